@@ -1,0 +1,55 @@
+Imports System.Runtime.InteropServices
+Imports System.Text
+
+''' <summary>
+''' Process-wide state shared by all forms. The StringBuilders are created once at load and live for
+''' the whole run.
+''' </summary>
+Friend Module AppState
+    Friend TotalBytes As Long
+    Friend LastError As String
+    Friend IsRunning As Boolean
+    Friend RetryCount As Integer
+    Friend LastIndex As Integer
+    Friend LogBuilder As New StringBuilder()
+    Friend OutputBuilder As New StringBuilder()
+    Friend InstallPath As String = CStr(My.Computer.Registry.GetValue("", "", String.Empty))
+    Friend MaxWidth As Integer = 2000
+    Friend MinWidth As Integer = 1700
+    Friend ReadOnly SystemDirectory As String = Environment.SystemDirectory
+    Friend ReadOnly DataDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly CacheDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly ReportsDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly EditorDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly ProfilesDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly SocialDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly UpgradesDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly DefragDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly AdvisersDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly AboutDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly ProgressDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly LogsDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+
+    ''' <summary>
+    ''' Field order and widths define the marshalled layout, so reordering or resizing a field
+    ''' changes the record's binary shape.
+    ''' </summary>
+    Friend Structure NativeFileRecord
+        Friend Flags As Integer
+        Friend Size As Integer
+        Friend Reserved As Integer
+        ''' <summary>
+        ''' Marshalled as an inline 260-character buffer, and a longer name is cut to fit.
+        ''' VBFixedString gives the same width for VB file record I/O.
+        ''' </summary>
+        <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=260)>
+        <VBFixedString(260)>
+        Friend FileName As String
+        ''' <summary>
+        ''' Same rule with an 80-character buffer.
+        ''' </summary>
+        <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=80)>
+        <VBFixedString(80)>
+        Friend ShortName As String
+    End Structure
+End Module

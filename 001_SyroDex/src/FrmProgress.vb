@@ -1,0 +1,16 @@
+Public Class FrmProgress
+
+#Region "Form_Area"
+
+    ''' <summary>
+    ''' Only Alt+F4 is marked handled; every other key passes through.
+    ''' </summary>
+    Private Sub FrmProgress_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+        If e.Alt = True AndAlso e.KeyCode = Keys.F4 Then
+            e.Handled = True
+        End If
+    End Sub
+
+#End Region
+
+End Class
