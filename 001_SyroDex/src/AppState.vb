@@ -1,5 +1,6 @@
 Imports System.Runtime.InteropServices
 Imports System.Text
+Imports System.Security.Principal
 
 ''' <summary>
 ''' Process-wide state shared by all forms. The StringBuilders are created once at load and live for
@@ -13,19 +14,19 @@ Friend Module AppState
     Friend LastIndex As Integer
     Friend LogBuilder As New StringBuilder()
     Friend OutputBuilder As New StringBuilder()
-    Friend InstallPath As String = CStr(My.Computer.Registry.GetValue("", "", String.Empty))
+    Friend InstallPath As String = CStr(My.Computer.Registry.GetValue(EmbeddedResourceText.GetString(-646360668), String.Empty, String.Empty))
     Friend MaxWidth As Integer = 2000
     Friend MinWidth As Integer = 1700
     Friend ReadOnly SystemDirectory As String = Environment.SystemDirectory
-    Friend ReadOnly DataDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly DataDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Data"
     Friend ReadOnly CacheDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
     Friend ReadOnly ReportsDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
-    Friend ReadOnly EditorDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly EditorDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Editor"
     Friend ReadOnly ProfilesDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
     Friend ReadOnly SocialDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
     Friend ReadOnly UpgradesDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
-    Friend ReadOnly DefragDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
-    Friend ReadOnly AdvisersDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
+    Friend ReadOnly DefragDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Defrag"
+    Friend ReadOnly AdvisersDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Advisers"
     Friend ReadOnly AboutDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
     Friend ReadOnly ProgressDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
     Friend ReadOnly LogsDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
@@ -52,4 +53,20 @@ Friend Module AppState
         <VBFixedString(80)>
         Friend ShortName As String
     End Structure
+
+    ''' <summary>True while game mode runs, that is while the game-mode engine is running.</summary>
+    Friend Function CheckRun() As Boolean
+        Return Process.GetProcessesByName("GFEngine").Length > 0
+    End Function
+
+    ''' <summary>True when the user is an administrator.</summary>
+    Friend Function HasFullAccess() As Boolean
+        Return New WindowsPrincipal(WindowsIdentity.GetCurrent()).IsInRole(WindowsBuiltInRole.Administrator)
+    End Function
+
+    ''' <summary>True when the user is a standard or power user.</summary>
+    Friend Function HasLimitedAccess() As Boolean
+        Dim User As New WindowsPrincipal(WindowsIdentity.GetCurrent())
+        Return User.IsInRole(WindowsBuiltInRole.User) OrElse User.IsInRole(WindowsBuiltInRole.PowerUser)
+    End Function
 End Module

@@ -37,6 +37,7 @@ Partial Class FrmAbout
         Me.VersionLabel = New System.Windows.Forms.Label()
         Me.OkButton = New System.Windows.Forms.Button()
         Me.UpgradeButton = New System.Windows.Forms.Button()
+        Me.ChkHideDlg = New System.Windows.Forms.CheckBox()
         Me.FadeTimer = New System.Windows.Forms.Timer(Me.components)
         Me.MainPanel.SuspendLayout()
         Me.SuspendLayout()
@@ -204,6 +205,13 @@ Partial Class FrmAbout
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.ClientSize = New System.Drawing.Size(439, 367)
+        Me.ChkHideDlg.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ChkHideDlg.AutoSize = True
+        Me.ChkHideDlg.Location = New System.Drawing.Point(12, 334)
+        Me.ChkHideDlg.Name = "ChkHideDlg"
+        Me.ChkHideDlg.TabIndex = 3
+        Me.ChkHideDlg.Text = "Don't show this dialog again"
+        Me.Controls.Add(Me.ChkHideDlg)
         Me.Controls.Add(Me.UpgradeButton)
         Me.Controls.Add(Me.OkButton)
         Me.Controls.Add(Me.MainPanel)
@@ -240,4 +248,5 @@ Partial Class FrmAbout
     Friend WithEvents OkButton As System.Windows.Forms.Button
     Friend WithEvents UpgradeButton As System.Windows.Forms.Button
     Friend WithEvents FadeTimer As System.Windows.Forms.Timer
+    Friend WithEvents ChkHideDlg As System.Windows.Forms.CheckBox
 End Class

@@ -133,19 +133,19 @@ Public Class FrmEditor
         Else
             ' StartList is rebuilt from the same items being written, so it matches the saved
             ' file.
-            FrmMainMenu.StartList.Clear()
+            FrmMain.GameCollection.Clear()
             File.SetAttributes(AppState.AdvisersDirectory, FileAttributes.Normal)
             Dim sWrite As New StreamWriter(AppState.AdvisersDirectory, False, Encoding.Default)
             sWrite.WriteLine("#")
             sWrite.WriteLine("# შეიქმნა")
             For Count = 0 To LstItems.Items.Count - 1
                 sWrite.WriteLine(LstItems.Items(Count).ToString & ";")
-                FrmMainMenu.StartList.Add(LstItems.Items(Count).ToString)
+                FrmMain.GameCollection.Add(LstItems.Items(Count).ToString)
             Next
             sWrite.Close()
         End If
 
-        FrmMainMenu.LstList.Items.Clear()
+        FrmMain.FileList.Items.Clear()
         ' This closes the modal dialog with OK only after a save. BtnCancel returns Cancel.
         DialogResult = DialogResult.OK
     End Sub

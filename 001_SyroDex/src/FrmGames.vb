@@ -11,7 +11,7 @@ Partial Public Class FrmGames
     ''' </summary>
     Private Declare Function DestroyIcon Lib "user32.dll" (ByVal HIcon As Integer) As Integer
     Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
-    Private Declare Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfoA" (ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As SHFILEINFO, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As Integer
+    Private Declare Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfoA" (ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As FrmMain.ShellFileInfo, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As Integer
     ''' <summary>
     ''' Slot 0 holds the large and slot 1 the small system image list handle filled in at load; slot
     ''' 2 is never written.
@@ -27,7 +27,7 @@ Partial Public Class FrmGames
     End Sub
 
     Private Sub Games_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim FI As SHFILEINFO
+        Dim FI As FrmMain.ShellFileInfo
         Dim Int As Integer
         ' The loop value serves twice: as the small-icon bit of SHGetFileInfo and as the ListView
         ' image-list slot, so pass 0 pairs large icons with the normal view and pass 1 small icons
@@ -112,8 +112,8 @@ Partial Public Class FrmGames
         Me.DialogResult = DialogResult.OK
     End Sub
     ''' <summary>
-    ''' The games file is one string of entries each ended by ';'; new entries are appended with the
-    ''' "exe=" prefix.
+    ''' The games file is one string of entries each ended by ';'; entries with the "exe=" prefix are
+    ''' not listed, so new entries are appended as the bare path.
     ''' </summary>
     Private Sub BtnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdd.Click
         If Me.FileDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -149,7 +149,7 @@ Partial Public Class FrmGames
             Dim GMFI As New FileInfo(GamesFile)
             GMFI.Attributes = FileAttributes.Normal
             Dim gFile As StreamWriter = New StreamWriter(GamesFile, True)
-            gFile.Write("exe=" & Me.FileDlg.FileName & ";")
+            gFile.Write(Me.FileDlg.FileName & ";")
             gFile.Close()
             UpdateGamesList()
         End If
@@ -163,10 +163,10 @@ Partial Public Class FrmGames
         For ItemSel = 0 To Me.LstGames.SelectedIndices.Count - 1
             arLi = Me.LstGames.SelectedIndices.Item(ItemSel)
         Next ItemSel
-        ' Syrodex's quit button is clicked only when IsGameRunning returns False.
+        ' The main window's PLAY button is clicked only when game mode is not running.
         If gcSettings.AutoGM = True Then
-            If IsGameRunning() = False Then
-                Syrodex.BtnQuit.PerformClick()
+            If AppState.CheckRun() = False Then
+                FrmMain.StartButton.PerformClick()
             End If
         End If
         ' The list is sorted by folder name, so indices do not follow file order; sub-item 1 holds
@@ -190,7 +190,7 @@ Partial Public Class FrmGames
         If gcSettings.AutoExit = True Then
             ' Exits the whole application when the main window is visible (Opacity not 0);
             ' otherwise only this form closes.
-            If Syrodex.Opacity <> 0 Then
+            If FrmMain.Opacity <> 0 Then
                 Application.Exit()
             Else
                 Me.Close()
@@ -222,9 +222,9 @@ Partial Public Class FrmGames
         Catch ex As ArgumentException
             FrmProgress.QuitPic.Image = Nothing
         End Try
-        FrmProgress.InfoLbl.Text = " Defragmenting game files..."
-        FrmProgress.BarProgress.Style = ProgressBarStyle.Marquee
-        FrmProgress.BarProgress.Value = 0
+        FrmProgress.LblProgress.Text = " Defragmenting game files..."
+        FrmProgress.PBProgress.Style = ProgressBarStyle.Marquee
+        FrmProgress.PBProgress.Value = 0
         FrmProgress.BtnCancel.Enabled = False
         ' RunWorkerAsync starts first, then ShowDialog blocks here until the progress form closes;
         ' the worker cannot close it, so ThrdComplete2 re-enables Cancel to let the user do it.
@@ -340,7 +340,7 @@ Partial Public Class FrmGames
     ''' </summary>
     Private Sub UpdateGamesList()
         Dim arr() As String
-        Dim GFI As SHFILEINFO
+        Dim GFI As FrmMain.ShellFileInfo
         Dim GfiSize As Integer = Marshal.SizeOf(GFI)
         ' The icon flag also makes SHGetFileInfo fill iIcon, the file's index in the system image
         ' list used below.
@@ -372,7 +372,7 @@ Partial Public Class FrmGames
                         ' one folder show the same name.
                         LsVitm.Text = DIrInfo.Name
                         LsVitm.SubItems.Add(arr(GMVc).Trim())
-                        LsVitm.ImageIndex = GFI.iIcon
+                        LsVitm.ImageIndex = GFI.IconIndex
                         Me.LstGames.Items.Add(LsVitm)
                     End If
                 End If
@@ -429,9 +429,9 @@ Partial Public Class FrmGames
         Catch ex As ArgumentException
             FrmProgress.QuitPic.Image = Nothing
         End Try
-        FrmProgress.InfoLbl.Text = " Defragmentation process completed."
-        FrmProgress.BarProgress.Style = ProgressBarStyle.Blocks
-        FrmProgress.BarProgress.Value = 100
+        FrmProgress.LblProgress.Text = " Defragmentation process completed."
+        FrmProgress.PBProgress.Style = ProgressBarStyle.Blocks
+        FrmProgress.PBProgress.Value = 100
         FrmProgress.BtnCancel.Enabled = True
     End Sub
 End Class

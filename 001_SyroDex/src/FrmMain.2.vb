@@ -32,7 +32,7 @@ Partial Public Class FrmMain
             DirectCast(BodyButtonSpec, ButtonSpecAny).Enabled = ButtonEnabled.True
             DirectCast(CancelButtonSpec, ButtonSpecAny).Enabled = ButtonEnabled.True
             DirectCast(CloseButtonSpec, ButtonSpecAny).Enabled = ButtonEnabled.True
-            FileList.ContextMenuStrip = ctxMainListView
+            FileList.ContextMenuStrip = TrayMenu
 
         Else
 
@@ -47,8 +47,8 @@ Partial Public Class FrmMain
 
     Private Sub BrowseFolder(sender As Object, e As EventArgs)
 
-        If FolderBrowser.ShowDialog(Me) = DialogResult.OK Then
-            PathTextBox.Text = FolderBrowser.SelectedPath
+        If FolderPicker.ShowDialog(Me) = DialogResult.OK Then
+            PathTextBox.Text = FolderPicker.SelectedPath
         End If
 
     End Sub
@@ -88,11 +88,11 @@ Partial Public Class FrmMain
         ' This registry write runs only after all three checks pass.
         My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646376837), EmbeddedResourceText.GetString(-646376789), 1, RegistryValueKind.DWord)
 
-        ' The chosen folder reaches FrmInstall through AppState.LastError. It is set only while
+        ' The chosen folder reaches FrmDefrag through AppState.LastError. It is set only while
         ' that modal dialog is open and is reset once the dialog returns.
         AppState.LastError = PathTextBox.Text
 
-        My.Forms.FrmInstall.ShowDialog(Me)
+        My.Forms.FrmDefrag.ShowDialog(Me)
 
         PathTextBox.Text = String.Empty
 
@@ -301,19 +301,19 @@ Partial Public Class FrmMain
             ' whether this window hides and closes.
             If Not AppState.HasFullAccess() Then
 
-                My.Forms.FrmProgress.lblStatus.Text = EmbeddedResourceText.GetString(-646375755)
+                My.Forms.FrmProgress.LblProgress.Text = EmbeddedResourceText.GetString(-646375755)
                 My.Forms.FrmProgress.Tag = EmbeddedResourceText.GetString(-646375789)
 
             Else
 
-                My.Forms.FrmProgress.lblStatus.Text = EmbeddedResourceText.GetString(-646375708)
+                My.Forms.FrmProgress.LblProgress.Text = EmbeddedResourceText.GetString(-646375708)
                 My.Forms.FrmProgress.Tag = EmbeddedResourceText.GetString(-646375743)
 
             End If
 
             ' My.Forms hands back the same default instance each run, so the bar would otherwise
             ' keep the last run's value.
-            My.Forms.FrmProgress.pbStatus.Value = 0
+            My.Forms.FrmProgress.PBProgress.Value = 0
 
             ' The worker must start before ShowDialog, because ShowDialog blocks until the
             ' progress dialog closes.

@@ -8,7 +8,7 @@ Partial Public Class FrmMain
     ''' Field order must stay fixed, because the shell fills this record by position.
     ''' </summary>
     <StructLayout(LayoutKind.Sequential)> _
-Private Structure ShellFileInfo
+Friend Structure ShellFileInfo
         Dim IconHandle As Integer
         Dim IconIndex As Integer
         Dim Attributes As Integer

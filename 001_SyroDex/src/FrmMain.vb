@@ -20,36 +20,37 @@ Partial Public Class FrmMain : Inherits Form
                 Size = New Size(0, 0)
                 ' The main window stays at zero size, so the tool form needs its own taskbar entry
                 ' and a centred position.
-                FrmTools.ShowInTaskbar = True
-                FrmTools.StartPosition = FormStartPosition.CenterScreen
+                FrmProgress.ShowInTaskbar = True
+                FrmProgress.StartPosition = FormStartPosition.CenterScreen
                 StartButton.PerformClick()
                 Me.Close()
                 Exit Sub
             ElseIf (My.Application.CommandLineArgs.Item(0).ToLower = EmbeddedResourceText.GetString(-646360544)) Then
                 MinimumSize = New Size(0, 0)
                 Size = New Size(0, 0)
-                FrmConverter.ShowInTaskbar = True
-                FrmConverter.StartPosition = FormStartPosition.CenterScreen
-                FrmConverter.ShowDialog(Me)
+                FrmCProfile.ShowInTaskbar = True
+                FrmCProfile.StartPosition = FormStartPosition.CenterScreen
+                FrmCProfile.ShowDialog(Me)
                 Me.Close()
                 Exit Sub
             ElseIf (My.Application.CommandLineArgs.Item(0).ToLower = EmbeddedResourceText.GetString(-646360521)) Then
                 MinimumSize = New Size(0, 0)
                 Size = New Size(0, 0)
-                FrmGame.ShowInTaskbar = True
-                FrmGame.StartPosition = FormStartPosition.CenterScreen
-                FrmGame.ShowDialog(Me)
+                FrmGames.ShowInTaskbar = True
+                FrmGames.StartPosition = FormStartPosition.CenterScreen
+                FrmGames.ShowDialog(Me)
                 Me.Close()
                 Exit Sub
             ElseIf (My.Application.CommandLineArgs.Item(0).ToLower = EmbeddedResourceText.GetString(-646360554)) Then
                 MinimumSize = New Size(0, 0)
                 Size = New Size(0, 0)
-                FrmExclusive.ShowInTaskbar = True
-                FrmExclusive.StartPosition = FormStartPosition.CenterScreen
+                FrmEditor.FilePath = AppState.AdvisersDirectory
+                FrmEditor.ShowInTaskbar = True
+                FrmEditor.StartPosition = FormStartPosition.CenterScreen
                 ' Only this tool runs Set_Theme(False). The normal start-up further down uses
                 ' Set_Theme(True).
                 Set_Theme(False)
-                FrmExclusive.ShowDialog(Me)
+                FrmEditor.ShowDialog(Me)
                 Me.Close()
                 Exit Sub
             End If
@@ -89,7 +90,7 @@ Partial Public Class FrmMain : Inherits Form
             Me.Opacity = 1
 
             If CInt(My.Computer.Registry.GetValue(EmbeddedResourceText.GetString(-646360668), EmbeddedResourceText.GetString(-646353070), 0)) <> 1 Then
-                FrmMsgBox.ShowDialog(Me)
+                FrmAbout.ShowDialog(Me)
             End If
         End If
     End Sub
@@ -192,7 +193,7 @@ Partial Public Class FrmMain : Inherits Form
         ' questionnaire.
         If Me.MinimumSize.Width > 0 Then 'Verif si on doit afficher le questionnaire de fermeture
             If CInt(My.Computer.Registry.GetValue(EmbeddedResourceText.GetString(-646360668), EmbeddedResourceText.GetString(-646352978), 0)) <> 1 Then
-                FrmQuestions.ShowDialog(Me)
+                FrmUpgrade.ShowDialog(Me)
             End If
         End If
     End Sub
@@ -206,29 +207,30 @@ Partial Public Class FrmMain : Inherits Form
             RefreshTimer.Enabled = False
             StartFade()
             If CInt(My.Computer.Registry.GetValue(EmbeddedResourceText.GetString(-646360668), EmbeddedResourceText.GetString(-646353070), 0)) <> 1 Then
-                FrmMsgBox.ShowDialog(Me)
+                FrmAbout.ShowDialog(Me)
             End If
         End If
     End Sub
 
     Private Sub HandleEpClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        FrmConverter.ShowDialog(Me)
+        FrmCProfile.ShowDialog(Me)
     End Sub
 
     Private Sub HandleEkClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        FrmExclusive.ShowDialog(Me)
+        FrmEditor.FilePath = AppState.AdvisersDirectory
+        FrmEditor.ShowDialog(Me)
     End Sub
 
     Private Sub HandleEsClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' SelectedIndex 0 throws if the combo box has no items.
-        FrmGame.ComboBoxGameList.SelectedIndex = 0
-        FrmGame.ShowDialog(Me)
+        ' With no game selected, Play, Defrag and Remove act on the first game of the list.
+        FrmGames.LstGames.SelectedIndices.Clear()
+        FrmGames.ShowDialog(Me)
         ' ShowDialog blocks, so the merge sees whatever the dialog changed.
         MergeGameCollection()
     End Sub
 
     Private Sub HandleEtClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        FrmMsgBox.ShowDialog(Me)
+        FrmAbout.ShowDialog(Me)
     End Sub
 
     Private Sub HandleHelpClick(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -250,7 +252,7 @@ Partial Public Class FrmMain : Inherits Form
     End Sub
 
     Private Sub HandleEuClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        FrmQuestions.ShowDialog(Me)
+        FrmUpgrade.ShowDialog(Me)
     End Sub
 
     Private Sub HandleOpenStartupFileClick(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -262,7 +264,7 @@ Partial Public Class FrmMain : Inherits Form
     End Sub
 
     Private Sub HandleEjClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        FrmPatch.ShowDialog(Me)
+        FrmAdviser.ShowDialog(Me)
     End Sub
 
 
@@ -402,7 +404,7 @@ Partial Public Class FrmMain : Inherits Form
         ExitHeaderSpec.Visible = True
         ToolHeaderSpec.Visible = True
         OpenHeaderSpec.Visible = True
-        UpdateHeaderSpec.Visible = True
+        SaveHeaderSpec.Visible = True
         HelpHeaderSpec.Visible = True
         SettingsHeaderSpec.Visible = True
 
@@ -414,7 +416,7 @@ Partial Public Class FrmMain : Inherits Form
         ExitHeaderSpec.Visible = False
         ToolHeaderSpec.Visible = False
         OpenHeaderSpec.Visible = False
-        UpdateHeaderSpec.Visible = False
+        SaveHeaderSpec.Visible = False
         HelpHeaderSpec.Visible = False
         SettingsHeaderSpec.Visible = False
         ViewHeaderSpec.Type = PaletteButtonSpecStyle.RibbonExpand

@@ -25,6 +25,8 @@ Partial Class FrmProgress
         Me.BoxProgress = New ComponentFactory.Krypton.Toolkit.KryptonGroup()
         Me.LblProgress = New System.Windows.Forms.Label()
         Me.PBProgress = New System.Windows.Forms.ProgressBar()
+        Me.QuitPic = New System.Windows.Forms.PictureBox()
+        Me.BtnCancel = New System.Windows.Forms.Button()
         CType(Me.BoxProgress, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BoxProgress.Panel.SuspendLayout()
         Me.BoxProgress.SuspendLayout()
@@ -41,6 +43,8 @@ Partial Class FrmProgress
         '
         Me.BoxProgress.Panel.Controls.Add(Me.LblProgress)
         Me.BoxProgress.Panel.Controls.Add(Me.PBProgress)
+        Me.BoxProgress.Panel.Controls.Add(Me.QuitPic)
+        Me.BoxProgress.Panel.Controls.Add(Me.BtnCancel)
         Me.BoxProgress.Size = New System.Drawing.Size(440, 70)
         Me.BoxProgress.StateNormal.Border.Width = 1
         Me.BoxProgress.TabIndex = 0
@@ -66,6 +70,23 @@ Partial Class FrmProgress
         Me.PBProgress.TabIndex = 0
         Me.PBProgress.TabStop = False
         '
+        'QuitPic
+        '
+        Me.QuitPic.Location = New System.Drawing.Point(4, 14)
+        Me.QuitPic.Name = "QuitPic"
+        Me.QuitPic.Size = New System.Drawing.Size(20, 20)
+        Me.QuitPic.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.QuitPic.TabStop = False
+        '
+        'BtnCancel
+        '
+        Me.BtnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.BtnCancel.Location = New System.Drawing.Point(332, 58)
+        Me.BtnCancel.Name = "BtnCancel"
+        Me.BtnCancel.Size = New System.Drawing.Size(80, 25)
+        Me.BtnCancel.TabIndex = 1
+        Me.BtnCancel.Text = "Cancel"
+        '
         'FrmProgress
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
@@ -90,4 +111,6 @@ Partial Class FrmProgress
     Friend WithEvents BoxProgress As ComponentFactory.Krypton.Toolkit.KryptonGroup
     Friend WithEvents LblProgress As System.Windows.Forms.Label
     Friend WithEvents PBProgress As System.Windows.Forms.ProgressBar
+    Friend WithEvents QuitPic As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnCancel As System.Windows.Forms.Button
 End Class

@@ -11,6 +11,10 @@ Public Class FrmProgress
         End If
     End Sub
 
+    Private Sub BtnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCancel.Click
+        Me.Close()
+    End Sub
+
 #End Region
 
 End Class
