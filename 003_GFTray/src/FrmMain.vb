@@ -55,6 +55,11 @@ Partial Public Class FrmMain
         AddHandler Microsoft.Win32.SystemEvents.SessionEnding, AddressOf FrmMain_SessionEnding
         ' Passing -1 for both sizes trims this process's own working set after startup.
         NativeMethods.SetProcessWorkingSetSize(Process.GetCurrentProcess.Handle, -1, -1)
+        ' The game to wait for reaches GFTray as its start argument.
+        If My.Application.CommandLineArgs.Count > 0 Then
+            NativeMethods.GamePath = My.Application.CommandLineArgs(0)
+            BWGameWait.RunWorkerAsync()
+        End If
     End Sub
 
     Private Sub FrmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -317,8 +322,8 @@ Partial Public Class FrmMain
             Try
                 Dim ReportedProcess As Process = Process.GetProcessById(CInt(e.UserState))
                 If ReportedProcess.ProcessName.ToLower <> StringLookup.GetString(-656983429) Then
-                    My.Forms.FrmNotify.LblProcessName.Text = ReportedProcess.ProcessName
-                    My.Forms.FrmNotify.LblFilePath.Text = ReportedProcess.MainModule.FileName
+                    My.Forms.FrmNotify.LblPrcsName.Text = ReportedProcess.ProcessName
+                    My.Forms.FrmNotify.LblPrcsPath.Text = ReportedProcess.MainModule.FileName
                     If Not My.Forms.FrmNotify.Visible Then
                         My.Forms.FrmNotify.Show()
                     ElseIf My.Forms.FrmNotify.Opacity = 0 Then

@@ -41,6 +41,11 @@ Public Class FrmNotify
         End If
     End Sub
 
+    Private Sub DragStart(ByVal sender As Object, ByVal e As MouseEventArgs)
+        MouseIsDown = True
+        MouseOffset = New Point(e.X, e.Y)
+    End Sub
+
     Private Sub DragStop(ByVal sender As Object, ByVal e As MouseEventArgs) Handles LblHdr.MouseUp
         MouseIsDown = False
     End Sub
