@@ -1,0 +1,143 @@
+Imports ComponentFactory.Krypton.Toolkit
+Imports Microsoft.Win32
+
+Public Class MainWindowTests
+    Private Shared ReadOnly SettingsKey As String = Hidden(-646360668)
+
+    Private Shared Sub SetFlag(id As Integer, value As Integer)
+        My.Computer.Registry.SetValue(SettingsKey, Hidden(id), value, RegistryValueKind.DWord)
+    End Sub
+
+    ''' <summary>A shown main window, as its buttons click only when visible; no start-up message.</summary>
+    Private Shared Function ShownMain() As FrmMain
+        SetFlag(-646353070, 1)
+        Dim Main As New FrmMain()
+        Main.Show()
+        Return Main
+    End Function
+
+    Private Shared Function OpenPanel(main As FrmMain) As Integer
+        Dim Specs() As ButtonSpecAny = {main.TopButtonSpec, main.ViewHeaderSpec, main.ApplyButtonSpec, main.FooterButtonSpec, main.ScanHeaderSpec}
+        Return Array.FindIndex(Specs, Function(s) s.Type = PaletteButtonSpecStyle.RibbonMinimize)
+    End Function
+
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    <InlineData(2)>
+    <InlineData(3)>
+    <InlineData(4)>
+    Public Sub StartReopensTheSavedPanel(saved As Integer)
+        SetFlag(-646353045, saved)
+        Using Main As New FrmMain()
+            Reach.Call(Main, "HandleStartup", Main, EventArgs.Empty)
+            Assert.Equal(saved, OpenPanel(Main))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartRunsTheFadeByItsFlagAndShowsTheMessageOnce()
+        SetFlag(-646360678, 1)
+        Using Main As New FrmMain()
+            Reach.Call(Main, "HandleStartup", Main, EventArgs.Empty)
+            Assert.True(Main.RefreshTimer.Enabled)
+        End Using
+        SetFlag(-646360678, 0)
+        SetFlag(-646353070, 0)
+        Using Main As New FrmMain(), Recorder As New DialogRecorder()
+            Reach.Call(Main, "OnActivated", EventArgs.Empty)
+            Reach.Call(Main, "OnActivated", EventArgs.Empty)
+            Assert.Equal(1, Recorder.Shown.Count)
+            Assert.StartsWith("FrmAbout", Recorder.Shown(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PanelButtonsOpenOnePanelAndTheOpenOneMovesOnWrapping()
+        Using Main As New FrmMain()
+            Main.ScanHeaderSpec.PerformClick()
+            Assert.Equal(4, OpenPanel(Main))
+            Assert.Equal(28, Main.TopHeaderGroup2.Height)
+            Main.ScanHeaderSpec.PerformClick()
+            Assert.Equal(0, OpenPanel(Main))
+            Assert.Equal(28, Main.StatusHeaderGroup.Height)
+            Main.ViewHeaderSpec.PerformClick()
+            Main.ViewHeaderSpec.PerformClick()
+            Assert.Equal(2, OpenPanel(Main))
+            Assert.False(Main.SaveHeaderSpec.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KeysClickTheirButtons()
+        Using Main As New FrmMain(), Recorder As New DialogRecorder()
+            Reach.Call(Main, "HandleKeyDown", Main, New KeyEventArgs(Keys.Control Or Keys.V))
+            Reach.Call(Main, "HandleKeyDown", Main, New KeyEventArgs(Keys.F1))
+            Reach.Call(Main, "HandleKeyDown", Main, New KeyEventArgs(Keys.Control Or Keys.A))
+            Assert.StartsWith("FrmAbout", Recorder.Shown(0))
+            Assert.Contains(Hidden(-646360625), Recorder.Shown(1))
+            Assert.StartsWith("FrmUpgrade", Recorder.Shown(2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CloseWritesTheGameListSavesThePanelAndAsksUnlessItsFlagIs1()
+        SetFlag(-646352978, 0)
+        Using Main As New FrmMain(), Recorder As New DialogRecorder()
+            Main.GameCollection.Clear()
+            Main.GameCollection.AddRange({"first", "second"})
+            Main.FooterButtonSpec.PerformClick()
+            Reach.Call(Main, "HandleFormClosing", Main, New FormClosingEventArgs(CloseReason.UserClosing, False))
+            Dim Lines = File.ReadAllLines(AppState.AdvisersDirectory)
+            Assert.Equal({Hidden(-646348913), Hidden(-646348821), "first" & Hidden(-646349073), "second" & Hidden(-646349073)}, Lines)
+            Assert.Equal(3, My.Computer.Registry.GetValue(SettingsKey, Hidden(-646353045), 0))
+            Assert.StartsWith("FrmUpgrade", Recorder.Shown.Single())
+        End Using
+        SetFlag(-646352978, 1)
+        Using Main As New FrmMain(), Recorder As New DialogRecorder()
+            Assert.Equal({"first", "second"}, Main.GameCollection)
+            Reach.Call(Main, "HandleFormClosing", Main, New FormClosingEventArgs(CloseReason.UserClosing, False))
+            Assert.Empty(Recorder.Shown)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ApplyRefusesAMissingFolderADriveRootAndAMissingTool()
+        Dim Folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "syrodex-apply")).FullName
+        Using Main As FrmMain = ShownMain(), Recorder As New DialogRecorder()
+            For Each Chosen In {Folder & "-missing", Path.GetPathRoot(Folder), Folder}
+                Main.PathTextBox.Text = Chosen
+                Main.RunButton.PerformClick()
+            Next
+            Assert.Contains(Hidden(-646377244), Recorder.Shown(0))
+            Assert.Contains(Hidden(-646377271), Recorder.Shown(1))
+            Assert.Contains(Hidden(-646376948), Recorder.Shown(2))
+            Assert.Equal(Folder, Main.PathTextBox.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub QuickLinksShowTheInformationMessageForAMissingTarget()
+        Using Main As FrmMain = ShownMain(), Recorder As New DialogRecorder()
+            Main.StopButton.PerformClick()
+            Main.ConfirmButton.PerformClick()
+            Assert.Equal(2, Recorder.Shown.Count)
+            Assert.All(Recorder.Shown, Sub(s) Assert.Contains(Hidden(-646377185), s))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PlayRunsTheWorkerClosesTheProgressAndReportsMemory()
+        SetFlag(-646375846, 1)
+        SetFlag(-646375733, 0)
+        Using Main As FrmMain = ShownMain(), Recorder As New DialogRecorder(GetType(FrmProgress))
+            Main.StartButton.PerformClick()
+            Assert.True(AppState.HasFullAccess())
+            Assert.Equal(Hidden(-646375708), Global.SyroDex.My.MyProject.Forms.FrmProgress.LblProgress.Text)
+            Assert.Equal(100, Global.SyroDex.My.MyProject.Forms.FrmProgress.PBProgress.Value)
+            Assert.StartsWith("FrmResult", Recorder.Shown.Single())
+            Assert.NotEqual(0, AppState.LogBuilder.Length)
+            Assert.True(Main.Visible OrElse Not Main.IsDisposed)
+        End Using
+    End Sub
+End Class
