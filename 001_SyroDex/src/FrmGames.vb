@@ -7,11 +7,12 @@ Imports System.ComponentModel
 Partial Public Class FrmGames
     ''' <summary>
     ''' DestroyIcon, SendMessage and SHGetFileInfo use the ANSI entry points, so paths go through
-    ''' the ANSI code page.
+    ''' the ANSI code page; SHGetFileInfo's path is passed as a plain ANSI string, which may be
+    ''' Nothing (Mono can't pass Nothing as VB's by-reference string).
     ''' </summary>
     Private Declare Function DestroyIcon Lib "user32.dll" (ByVal HIcon As Integer) As Integer
     Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
-    Private Declare Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfoA" (ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As FrmMain.ShellFileInfo, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As Integer
+    Private Declare Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfoA" (<MarshalAs(UnmanagedType.LPStr)> ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As FrmMain.ShellFileInfo, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As Integer
     ''' <summary>
     ''' Slot 0 holds the large and slot 1 the small system image list handle filled in at load; slot
     ''' 2 is never written.
@@ -417,7 +418,6 @@ Partial Public Class FrmGames
             MessageBox.Show(ErrNoDefragger, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Thread.Sleep(DefragSleep)
-        Application.ExitThread()
     End Sub
     ''' <summary>
     ''' Runs when the worker finishes and switches the progress form from the marquee to a full bar.

@@ -133,6 +133,8 @@ namespace ComponentFactory.Krypton.Toolkit
     {
         public KryptonGroup() { Controls.Add(Panel); }
         public KryptonGroupPanel Panel { get; } = new KryptonGroupPanel();
+        /// <summary>Sizes the panel at once, even while layout is suspended, so that its children anchor to its real size.</summary>
+        protected override void OnSizeChanged(EventArgs e) { Panel.Size = ClientSize; base.OnSizeChanged(e); }
         public PaletteBackStyle GroupBackStyle { get; set; }
         public PaletteState StateNormal { get; } = new PaletteState();
         public void BeginInit() { }
@@ -216,6 +218,8 @@ namespace ComponentFactory.Krypton.Toolkit
             ButtonSpecs = header.ButtonSpecs;
         }
         public KryptonGroupPanel Panel { get; } = new KryptonGroupPanel();
+        /// <summary>Sizes the panel at once, even while layout is suspended, so that its children anchor to its real size.</summary>
+        protected override void OnSizeChanged(EventArgs e) { Panel.Bounds = new Rectangle(0, header.Height, ClientSize.Width, Math.Max(0, ClientSize.Height - header.Height)); base.OnSizeChanged(e); }
         public ControlValues ValuesPrimary => header.Values;
         public ButtonSpecCollection ButtonSpecs { get; }
         public bool AllowButtonSpecToolTips { get; set; }
@@ -268,7 +272,7 @@ namespace ComponentFactory.Krypton.Toolkit
 
         internal void AttachTo(Control host, int height)
         {
-            button = new Button { AutoSize = true, AutoEllipsis = true, Height = height, MinimumSize = new Size(height, height), MaximumSize = new Size(110, height), FlatStyle = FlatStyle.Flat, Margin = new Padding(1), Font = SystemFonts.MessageBoxFont };
+            button = new Button { AutoSize = true, AutoSizeMode = AutoSizeMode.GrowAndShrink, AutoEllipsis = true, Height = height, MinimumSize = new Size(height, height), MaximumSize = new Size(110, height), FlatStyle = FlatStyle.Flat, Margin = Padding.Empty, Padding = Padding.Empty };
             button.FlatAppearance.BorderSize = 0;
             button.Click += (s, e) => OnButtonClick();
             host.Controls.Add(button);
