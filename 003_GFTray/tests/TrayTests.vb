@@ -2,6 +2,15 @@ Imports System.Reflection
 Imports Microsoft.Win32
 
 Public Class TrayTests
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XDefaultRootWindow Lib "libX11.so.6" (ByVal display As IntPtr) As IntPtr
+    Private Declare Function XCreateSimpleWindow Lib "libX11.so.6" (ByVal display As IntPtr, ByVal parent As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer, ByVal border As Integer, ByVal borderColor As IntPtr, ByVal background As IntPtr) As IntPtr
+    Private Declare Function XInternAtom Lib "libX11.so.6" (ByVal display As IntPtr, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal name As String, ByVal onlyIfExists As Integer) As IntPtr
+    Private Declare Function XChangeProperty Lib "libX11.so.6" (ByVal display As IntPtr, ByVal window As IntPtr, ByVal [property] As IntPtr, ByVal type As IntPtr, ByVal format As Integer, ByVal mode As Integer, ByRef data As IntPtr, ByVal count As Integer) As Integer
+    Private Declare Function XMapWindow Lib "libX11.so.6" (ByVal display As IntPtr, ByVal window As IntPtr) As Integer
+    Private Declare Function XSetInputFocus Lib "libX11.so.6" (ByVal display As IntPtr, ByVal window As IntPtr, ByVal revertTo As Integer, ByVal time As IntPtr) As Integer
+    Private Declare Function XSync Lib "libX11.so.6" (ByVal display As IntPtr, ByVal discard As Integer) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal display As IntPtr) As Integer
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public
 
     Private Shared Function Hidden(id As Integer) As String
@@ -83,6 +92,62 @@ Public Class TrayTests
             [Call](Notify, "CloseNotify", Notify, EventArgs.Empty)
             Assert.Equal(0.0, Notify.Opacity)
         End Using
+    End Sub
+
+    ''' <summary>Maps an X window that declares the process's pid (_NET_WM_PID, a CARDINAL) and gives it the input focus.</summary>
+    Private Shared Function FocusWindowOf(pid As Integer) As IntPtr
+        Dim Display = XOpenDisplay(IntPtr.Zero)
+        Dim Window = XCreateSimpleWindow(Display, XDefaultRootWindow(Display), 0, 0, 100, 100, 0, IntPtr.Zero, IntPtr.Zero)
+        XChangeProperty(Display, Window, XInternAtom(Display, "_NET_WM_PID", 0), New IntPtr(6), 32, 0, New IntPtr(pid), 1)
+        XMapWindow(Display, Window)
+        XSync(Display, 0)
+        XSetInputFocus(Display, Window, 2, IntPtr.Zero)
+        XSync(Display, 0)
+        Return Display
+    End Function
+
+    <Fact>
+    Public Sub LiveModeRaisesTheFocusedWindowsProcessAndPutsItBackWhenTurnedOff()
+        Registry.SetValue(Hidden(-656983446), Hidden(-656982635), 1)
+        Registry.SetValue(Hidden(-656983407), Hidden(-656983341), 1)
+        Registry.SetValue(Hidden(-656982551), Hidden(-656982764), 100)
+        Dim Game = Process.Start("sleep", "30")
+        Dim Display = FocusWindowOf(Game.Id)
+        Try
+            Using Main As New FrmMain()
+                [Call](Main, "ItmSyroDex_Tick", Main, EventArgs.Empty)
+                Dim Deadline = Date.Now.AddSeconds(5)
+                Do While Game.PriorityClass <> ProcessPriorityClass.AboveNormal AndAlso Date.Now < Deadline
+                    Threading.Thread.Sleep(100)
+                    Game.Refresh()
+                Loop
+                Assert.Equal(ProcessPriorityClass.AboveNormal, Game.PriorityClass)
+                Registry.SetValue(Hidden(-656983407), Hidden(-656983341), 0)
+                [Call](Main, "ItmSyroDex_Tick", Main, EventArgs.Empty)
+                Game.Refresh()
+                Assert.Equal(ProcessPriorityClass.Normal, Game.PriorityClass)
+            End Using
+        Finally
+            XCloseDisplay(Display)
+            Game.Kill()
+            Registry.SetValue(Hidden(-656983446), Hidden(-656982635), 0)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SessionEndPutsTheConfigFileValuesBackAndDeletesIt()
+        File.WriteAllText(ConfigFile(), "not-a-guid;x;7;8;text;default")
+        ' The handler ends its process, so a child process (Mono's C# shell) calls it.
+        Dim Script = Path.GetTempFileName() & ".cs"
+        File.WriteAllText(Script, "typeof(GFTray.FrmMain).GetMethod(""FrmMain_SessionEnding"", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Static).Invoke(null, new object[] { null, null });")
+        Dim Child = Process.Start(New ProcessStartInfo("csharp", "-r:""" & GetType(FrmMain).Assembly.Location & """ """ & Script & """") With {.UseShellExecute = False})
+        Child.WaitForExit()
+        Assert.Equal(0, Child.ExitCode)
+        Assert.False(File.Exists(ConfigFile()))
+        Assert.Equal(7, Registry.GetValue(Hidden(-656982805), Hidden(-656982979), Nothing))
+        Assert.Equal(8, Registry.GetValue(Hidden(-656983023), Hidden(-656982963), Nothing))
+        Assert.Equal("text", Registry.GetValue(Hidden(-656982805), Hidden(-656982107), Nothing))
+        Assert.Equal("default", Registry.GetValue(Hidden(-656982127), String.Empty, Nothing))
     End Sub
 
     <Fact>
