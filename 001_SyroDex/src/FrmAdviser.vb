@@ -391,13 +391,13 @@ Partial Public Class FrmAdviser
                     If ChkTweakApply.Checked Then
                         ' String kind is used on purpose for these numbers. ChooseTweak reads them
                         ' back through CInt, and the backup writes them through CStr.
-                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357811), 1000, Microsoft.Win32.RegistryValueKind.String)
-                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357798), 1000, Microsoft.Win32.RegistryValueKind.String)
-                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357699), EmbeddedResourceText.GetString(-646357641), 2000, Microsoft.Win32.RegistryValueKind.String)
+                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357811), "1000", Microsoft.Win32.RegistryValueKind.String)
+                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357798), "1000", Microsoft.Win32.RegistryValueKind.String)
+                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357699), EmbeddedResourceText.GetString(-646357641), "2000", Microsoft.Win32.RegistryValueKind.String)
                     Else
-                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357811), 5000, Microsoft.Win32.RegistryValueKind.String)
-                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357798), 20000, Microsoft.Win32.RegistryValueKind.String)
-                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357699), EmbeddedResourceText.GetString(-646357641), 20000, Microsoft.Win32.RegistryValueKind.String)
+                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357811), "5000", Microsoft.Win32.RegistryValueKind.String)
+                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357798), "20000", Microsoft.Win32.RegistryValueKind.String)
+                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357699), EmbeddedResourceText.GetString(-646357641), "20000", Microsoft.Win32.RegistryValueKind.String)
                     End If
                 ElseIf TreeCategories.SelectedNode.Index = 3 Then
                     ' Graphics Rendering:
@@ -479,9 +479,9 @@ Partial Public Class FrmAdviser
                 Else
                     ' Process Hang Responsiveness:
                     If ChkTweakApply.Checked Then
-                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646352362), 100, Microsoft.Win32.RegistryValueKind.String)
+                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646352362), "100", Microsoft.Win32.RegistryValueKind.String)
                     Else
-                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646352362), 400, Microsoft.Win32.RegistryValueKind.String)
+                        My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646352362), "400", Microsoft.Win32.RegistryValueKind.String)
                     End If
                 End If
             End If
@@ -523,9 +523,9 @@ Partial Public Class FrmAdviser
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646358742), EmbeddedResourceText.GetString(-646358706), 0, Microsoft.Win32.RegistryValueKind.DWord)
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357305), EmbeddedResourceText.GetString(-646357130), 2, Microsoft.Win32.RegistryValueKind.DWord)
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357305), EmbeddedResourceText.GetString(-646357171), 2, Microsoft.Win32.RegistryValueKind.DWord)
-            My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357811), 5000, Microsoft.Win32.RegistryValueKind.String)
-            My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357798), 20000, Microsoft.Win32.RegistryValueKind.String)
-            My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357699), EmbeddedResourceText.GetString(-646357641), 20000, Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357811), "5000", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646357798), "20000", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357699), EmbeddedResourceText.GetString(-646357641), "20000", Microsoft.Win32.RegistryValueKind.String)
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646364483), EmbeddedResourceText.GetString(-646364421), EmbeddedResourceText.GetString(-646364472), Microsoft.Win32.RegistryValueKind.String)
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646365069), EmbeddedResourceText.GetString(-646365000), 0, Microsoft.Win32.RegistryValueKind.DWord)
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646363627), EmbeddedResourceText.GetString(-646363557), 0, Microsoft.Win32.RegistryValueKind.DWord)
@@ -541,7 +541,7 @@ Partial Public Class FrmAdviser
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646361162), 200000, Microsoft.Win32.RegistryValueKind.DWord)
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646361972), EmbeddedResourceText.GetString(-646361796), 1, Microsoft.Win32.RegistryValueKind.DWord)
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646361972), EmbeddedResourceText.GetString(-646361896), 1, Microsoft.Win32.RegistryValueKind.DWord)
-            My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646352362), 400, Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646352362), "400", Microsoft.Win32.RegistryValueKind.String)
             ' Start off again with the first tree node.
             TreeCategories.SelectedNode = TreeCategories.Nodes(0).Nodes(0)
             MessageBox.Show(EmbeddedResourceText.GetString(-646352198), My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions), False)

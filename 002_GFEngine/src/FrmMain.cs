@@ -595,7 +595,7 @@ public partial class FrmMain : System.Windows.Forms.Form
         {
             restoreData.AppendLine(Conversions.ToString(Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334727093), g.bb(1334726894), 400))) + g.bb(1334722948));
             // Written as a String even though the old value is read and recorded as an integer.
-            c.ah().Registry.SetValue(g.bb(1334727093), g.bb(1334726894), 100, Microsoft.Win32.RegistryValueKind.String);
+            c.ah().Registry.SetValue(g.bb(1334727093), g.bb(1334726894), "100", Microsoft.Win32.RegistryValueKind.String);
             restoreNeeded = true;
         }
         else
