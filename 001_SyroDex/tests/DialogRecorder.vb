@@ -6,6 +6,8 @@ Friend Class DialogRecorder
     Implements IDisposable
 
     Friend ReadOnly Shown As New List(Of String)
+    ''' <summary>When True, each dialog is answered with its accept button (OK, Yes, Open, Save) instead of closed.</summary>
+    Friend Accept As Boolean
     Private ReadOnly Ticker As New Timer With {.Interval = 50}
 
     Friend Sub New(ParamArray keepOpen() As Type)
@@ -15,7 +17,7 @@ Friend Class DialogRecorder
                     If Open.Modal AndAlso Not keepOpen.Contains(Open.GetType()) AndAlso Open.Visible Then
                         Dim Message = Open.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                         Shown.Add(Open.GetType().Name & "|" & Open.Text & "|" & If(Message Is Nothing, "", CStr(Message.GetValue(Open))))
-                        Open.Close()
+                        If Accept AndAlso Open.AcceptButton IsNot Nothing Then Open.AcceptButton.PerformClick() Else Open.Close()
                     End If
                 Next
             End Sub
@@ -44,6 +46,11 @@ Friend Module Reach
     Friend Function Field(target As Object, name As String) As Object
         Return target.GetType().GetField(name, Flags).GetValue(target)
     End Function
+
+    ''' <summary>Sets a flag under the settings key, as a user does with the README's registry call.</summary>
+    Friend Sub SetFlag(id As Integer, value As Integer)
+        Microsoft.Win32.Registry.SetValue(Hidden(-646360668), Hidden(id), value, Microsoft.Win32.RegistryValueKind.DWord)
+    End Sub
 
     ''' <summary>The hidden string that the part's stand-in returns for an id.</summary>
     Friend Function Hidden(id As Integer) As String

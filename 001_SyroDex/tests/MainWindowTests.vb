@@ -4,10 +4,6 @@ Imports Microsoft.Win32
 Public Class MainWindowTests
     Private Shared ReadOnly SettingsKey As String = Hidden(-646360668)
 
-    Private Shared Sub SetFlag(id As Integer, value As Integer)
-        My.Computer.Registry.SetValue(SettingsKey, Hidden(id), value, RegistryValueKind.DWord)
-    End Sub
-
     ''' <summary>A shown main window, as its buttons click only when visible; no start-up message.</summary>
     Private Shared Function ShownMain() As FrmMain
         SetFlag(-646353070, 1)
@@ -69,14 +65,29 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub KeysClickTheirButtons()
+    Public Sub KeysAndHeaderItemsOpenTheirDialogsHelpAndMessages()
+        File.WriteAllText(AppState.AdvisersDirectory, "")
         Using Main As New FrmMain(), Recorder As New DialogRecorder()
-            Reach.Call(Main, "HandleKeyDown", Main, New KeyEventArgs(Keys.Control Or Keys.V))
+            For Each Key In {Keys.V, Keys.P, Keys.T, Keys.D, Keys.S, Keys.U, Keys.A}
+                Reach.Call(Main, "HandleKeyDown", Main, New KeyEventArgs(Keys.Control Or Key))
+            Next
             Reach.Call(Main, "HandleKeyDown", Main, New KeyEventArgs(Keys.F1))
-            Reach.Call(Main, "HandleKeyDown", Main, New KeyEventArgs(Keys.Control Or Keys.A))
-            Assert.StartsWith("FrmAbout", Recorder.Shown(0))
-            Assert.Contains(Hidden(-646360625), Recorder.Shown(1))
-            Assert.StartsWith("FrmUpgrade", Recorder.Shown(2))
+            Main.ExitSpec.PerformClick()
+            Main.TertiaryMenuItem.PerformClick()
+            Dim Opened = Recorder.Shown.Select(Function(s) s.Split("|"c)(0)).ToArray()
+            Assert.Equal({"FrmAbout", "FrmAdviser", "FrmGames", "MessageBoxForm", "FrmEditor", "MessageBoxForm", "FrmUpgrade", "MessageBoxForm", "FrmCProfile"}, Opened)
+            Assert.EndsWith(Hidden(-646360625), Recorder.Shown(3))
+            Assert.EndsWith(Hidden(-646353002), Recorder.Shown(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DotsButtonFillsTheBoxFromTheFolderPicker()
+        Dim Folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "syrodex-picked")).FullName
+        Using Main As FrmMain = ShownMain(), Recorder As New DialogRecorder() With {.Accept = True}
+            Main.FolderPicker.SelectedPath = Folder
+            Main.HelpButtonSpec.PerformClick()
+            Assert.Equal(Folder, Main.PathTextBox.Text)
         End Using
     End Sub
 
