@@ -130,9 +130,10 @@ Public Class MainWindowTests
     <Fact>
     Public Sub QuickLinksShowTheInformationMessageForAMissingTarget()
         Using Main As FrmMain = ShownMain(), Recorder As New DialogRecorder()
-            Main.StopButton.PerformClick()
-            Main.ConfirmButton.PerformClick()
-            Assert.Equal(2, Recorder.Shown.Count)
+            For Each Link In {Main.StopButton, Main.NextButton, Main.PauseButton, Main.CancelButton, Main.PlayButton, Main.ResetButton, Main.BackButton, Main.ConfirmButton}
+                Link.PerformClick()
+            Next
+            Assert.Equal(8, Recorder.Shown.Count)
             Assert.All(Recorder.Shown, Sub(s) Assert.Contains(Hidden(-646377185), s))
         End Using
     End Sub
