@@ -115,16 +115,19 @@ Public Class GamesDialogTests
     End Sub
 
     <Fact>
-    Public Sub InstallDialogReportsSuccessForAnEmptyFolderAndAStopWhenTheDefragmenterCannotRun()
+    Public Sub InstallDialogFollowsItsFlagsReportsSuccessOrAStopAndCloseEndsTheDefragmenter()
         Dim Folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
         AppState.LastError = Folder
         Using Defrag As New FrmDefrag()
-            For Each Marquee In {0, 1}
-                SetFlag(-646350593, Marquee)
+            For Each Flag In {0, 1}
+                SetFlag(-646350593, Flag)
+                SetFlag(-646360678, Flag)
                 Reach.Call(Defrag, "FrmDefrag_Load", Defrag, EventArgs.Empty)
-                Assert.Equal(If(Marquee = 1, ProgressBarStyle.Marquee, ProgressBarStyle.Blocks), Defrag.PBDefrag.Style)
+                Assert.Equal(If(Flag = 1, ProgressBarStyle.Marquee, ProgressBarStyle.Blocks), Defrag.PBDefrag.Style)
+                Assert.Equal(Flag = 1, Defrag.TmrFade.Enabled)
             Next
             SetFlag(-646350593, 0)
+            SetFlag(-646360678, 0)
             For Each Content In {False, True}
                 If Content Then File.WriteAllText(Path.Combine(Folder, "data.bin"), "x")
                 Reach.Call(Defrag, "FrmDefrag_Load", Defrag, EventArgs.Empty)
@@ -133,6 +136,11 @@ Public Class GamesDialogTests
                 Assert.StartsWith(If(Content, "NTFS", "Defragmentasyon"), Defrag.LblDefrag.Text)
                 Assert.Equal(100, Defrag.PBDefrag.Value)
             Next
+            ' Closing ends the defragmenter that the worker started and recorded.
+            Dim Running = Process.Start("sleep", "30")
+            GetType(FrmDefrag).GetField("MyPid", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(Defrag, Running.Id)
+            Reach.Call(Defrag, "FrmDefrag_FormClosing", Defrag, New FormClosingEventArgs(CloseReason.UserClosing, False))
+            Assert.True(Running.WaitForExit(5000))
         End Using
     End Sub
 End Class

@@ -111,6 +111,7 @@ Public Class TrayTests
         Registry.SetValue(Hidden(-656983446), Hidden(-656982635), 1)
         Registry.SetValue(Hidden(-656983407), Hidden(-656983341), 1)
         Registry.SetValue(Hidden(-656982551), Hidden(-656982764), 100)
+        Registry.SetValue(Hidden(-656982551), Hidden(-656982771), 1000)
         Dim Game = Process.Start("sleep", "30")
         Dim Display = FocusWindowOf(Game.Id)
         Try
@@ -126,6 +127,12 @@ Public Class TrayTests
                 [Call](Main, "ItmSyroDex_Tick", Main, EventArgs.Empty)
                 Game.Refresh()
                 Assert.Equal(ProcessPriorityClass.Normal, Game.PriorityClass)
+                Deadline = Date.Now.AddSeconds(5)
+                Do While Main.BWGMLive.IsBusy AndAlso Date.Now < Deadline
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                Loop
+                Assert.False(Main.BWGMLive.IsBusy)
             End Using
         Finally
             XCloseDisplay(Display)
@@ -141,7 +148,7 @@ Public Class TrayTests
         Dim Script = Path.GetTempFileName() & ".cs"
         File.WriteAllText(Script, "typeof(GFTray.FrmMain).GetMethod(""FrmMain_SessionEnding"", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Static).Invoke(null, new object[] { null, null });")
         Dim Child = Process.Start(New ProcessStartInfo("csharp", "-r:""" & GetType(FrmMain).Assembly.Location & """ """ & Script & """") With {.UseShellExecute = False})
-        Child.WaitForExit()
+        Assert.True(Child.WaitForExit(60000))
         Assert.Equal(0, Child.ExitCode)
         Assert.False(File.Exists(ConfigFile()))
         Assert.Equal(7, Registry.GetValue(Hidden(-656982805), Hidden(-656982979), Nothing))
