@@ -229,6 +229,7 @@ Partial Public Class FrmMain
             Catch GPREX As Exception
             End Try
         End If
+        NIcon.Visible = False
         Me.Close()
     End Sub
 
@@ -287,6 +288,7 @@ Partial Public Class FrmMain
                     Try
                         DisplacedProcessorTime = WorkingSetProcess.TotalProcessorTime.TotalMilliseconds
                         Thread.Sleep(WSO_Delay)
+                        If BWGMLive.CancellationPending Then Exit Do
                         TotalProcessorTime = WorkingSetProcess.TotalProcessorTime.TotalMilliseconds
                         ' Percent of one core used over the sample. Example: 250 ms of processor
                         ' time over a 1000 ms delay gives 250 / 1000 * 100 = 25, which meets a
@@ -326,7 +328,9 @@ Partial Public Class FrmMain
                     My.Forms.FrmNotify.LblPrcsPath.Text = ReportedProcess.MainModule.FileName
                     If Not My.Forms.FrmNotify.Visible Then
                         My.Forms.FrmNotify.Show()
-                    ElseIf My.Forms.FrmNotify.Opacity = 0 Then
+                    End If
+                    ' The first show starts at opacity 0 too, so both fade in here.
+                    If My.Forms.FrmNotify.Opacity = 0 Then
                         My.Forms.FrmNotify.TmrFadeIn.Enabled = True
                     End If
                 End If

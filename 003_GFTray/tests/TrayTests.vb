@@ -106,16 +106,20 @@ Public Class TrayTests
         Return Display
     End Function
 
-    <Fact>
-    Public Sub LiveModeRaisesTheFocusedWindowsProcessAndPutsItBackWhenTurnedOff()
+    ''' <summary>100 raises at once; 25 samples the idle process over the delay first.</summary>
+    <Theory>
+    <InlineData(100)>
+    <InlineData(25)>
+    Public Sub LiveModeRaisesTheFocusedWindowsProcessAndPutsItBackWhenTurnedOff(trigger As Integer)
         Registry.SetValue(Hidden(-656983446), Hidden(-656982635), 1)
         Registry.SetValue(Hidden(-656983407), Hidden(-656983341), 1)
-        Registry.SetValue(Hidden(-656982551), Hidden(-656982764), 100)
+        Registry.SetValue(Hidden(-656982551), Hidden(-656982764), trigger)
         Registry.SetValue(Hidden(-656982551), Hidden(-656982771), 1000)
         Dim Game = Process.Start("sleep", "30")
         Dim Display = FocusWindowOf(Game.Id)
         Try
             Using Main As New FrmMain()
+                Main.TmrUpdateSet.Stop() ' only the test's own ticks run
                 [Call](Main, "ItmSyroDex_Tick", Main, EventArgs.Empty)
                 Dim Deadline = Date.Now.AddSeconds(5)
                 Do While Game.PriorityClass <> ProcessPriorityClass.AboveNormal AndAlso Date.Now < Deadline
@@ -133,12 +137,34 @@ Public Class TrayTests
                     Threading.Thread.Sleep(50)
                 Loop
                 Assert.False(Main.BWGMLive.IsBusy)
+                Game.Refresh()
+                Assert.Equal(ProcessPriorityClass.Normal, Game.PriorityClass)
             End Using
         Finally
             XCloseDisplay(Display)
             Game.Kill()
             Registry.SetValue(Hidden(-656983446), Hidden(-656982635), 0)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheFirstNoticeFadesInThenOut()
+        Using Main As New FrmMain()
+            [Call](Main, "BWGMLive_ProgressChanged", Main, New ComponentModel.ProgressChangedEventArgs(0, Process.GetCurrentProcess().Id))
+        End Using
+        Dim Notify = GFTray.My.Forms.FrmNotify
+        Assert.Equal(Process.GetCurrentProcess().ProcessName, Notify.LblPrcsName.Text)
+        Dim Deadline = Date.Now.AddSeconds(2)
+        Do While Notify.Opacity < 1 AndAlso Date.Now < Deadline
+            Application.DoEvents()
+        Loop
+        Assert.Equal(1.0, Notify.Opacity, 3)
+        Deadline = Date.Now.AddSeconds(5)
+        Do While Notify.Opacity > 0 AndAlso Date.Now < Deadline
+            Application.DoEvents()
+        Loop
+        Assert.Equal(0.0, Notify.Opacity, 3)
+        Notify.Close()
     End Sub
 
     <Fact>
@@ -158,11 +184,13 @@ Public Class TrayTests
     End Sub
 
     <Fact>
-    Public Sub ExitStopsTheTimerAndCloses()
+    Public Sub ExitStopsTheTimerHidesTheIconAndCloses()
         Dim Main As New FrmMain()
         Main.Show()
         Main.ItmExit.PerformClick()
         Assert.False(Main.TmrUpdateSet.Enabled)
+        ' Mono never disposes the icon with the form; left shown, its finalizer keeps the process alive.
+        Assert.False(Main.NIcon.Visible)
         Assert.True(Main.IsDisposed)
     End Sub
 End Class
