@@ -96,6 +96,7 @@ Public Class FrmCProfile
         Dim KSyroDex As RegistryKey = Registry.CurrentUser.OpenSubKey(GAME_REGISTRY, True)
 
         KSyroDex.CreateSubKey(Me.TxtProfileName.Text.Trim, RegistryKeyPermissionCheck.Default, RegistryOptions.None)
+        FrmMain.CboProfiles.Items.Add(Me.TxtProfileName.Text.Trim)
 
         ' Setting DialogResult closes the dialog as OK; the error paths above exit without it, so
         ' the dialog stays open.

@@ -25,12 +25,12 @@ Public Class FrmEditor
         Dim strAllFiles As String()
         Dim sReader As New StreamReader(FilePath, Encoding.Default)
         Dim StrFiles As String = sReader.ReadToEnd
-        strAllFiles = StrFiles.Split(";"c)
+        strAllFiles = StrFiles.Split(";"c, ControlChars.Cr, ControlChars.Lf)
         sReader.Close()
 
         For Count = 0 To strAllFiles.Length - 1
-            ' Entries are the semicolon-separated segments. A segment whose trimmed text starts
-            ' with # is dropped whole, and blank segments are dropped.
+            ' Entries are the segments between semicolons and line breaks. A segment whose trimmed
+            ' text starts with # (a header line) is dropped, and blank segments are dropped.
             If Not strAllFiles(Count).Trim.StartsWith("#") Then
                 If Not String.IsNullOrWhiteSpace(strAllFiles(Count).Trim) Then
                     ' Entries are lowercased here and in BtnAdd_Click, so the ordinal Contains

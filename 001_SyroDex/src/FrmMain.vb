@@ -217,8 +217,12 @@ Partial Public Class FrmMain : Inherits Form
     End Sub
 
     Private Sub HandleEkClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Until the first close writes it, the game-list file does not exist: the editor opens empty.
+        If Not File.Exists(AppState.AdvisersDirectory) Then File.Create(AppState.AdvisersDirectory).Close()
         FrmEditor.FilePath = AppState.AdvisersDirectory
         FrmEditor.ShowDialog(Me)
+        ' A save rebuilt GameCollection and cleared FileList.
+        ShowGameCollection()
     End Sub
 
     Private Sub HandleEsClick(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -206,7 +206,34 @@ Public Class OtherDialogTests
             Editor.BtnSave.PerformClick()
             Assert.Equal({"game.exe;", "third;"}, File.ReadAllLines(AppState.AdvisersDirectory).Skip(2))
             Assert.Equal({"game.exe", "third"}, Main.GameCollection)
+            ' The saved file opens again with every entry; only its header lines are skipped.
+            Reach.Call(Editor, "FrmEditor_Load", Editor, EventArgs.Empty)
+            Assert.Equal({"game.exe", "third"}, Editor.LstItems.Items.Cast(Of String)())
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub SpeedOnAFirstRunOpensAnEmptyEditorWhoseSaveWritesTheListAndShowsIt()
+        File.Delete(AppState.AdvisersDirectory)
+        Dim Main = Global.SyroDex.My.MyProject.Forms.FrmMain, Editor = Global.SyroDex.My.MyProject.Forms.FrmEditor
+        Dim Opened As Integer = -1
+        Using Ticker As New Timer With {.Interval = 50}
+            AddHandler Ticker.Tick,
+                Sub()
+                    If Not Editor.Visible Then Return
+                    Ticker.Stop()
+                    Opened = Editor.LstItems.Items.Count
+                    Editor.TxtAddItem.Text = "alpha"
+                    Editor.BtnAdd.PerformClick()
+                    Editor.BtnSave.PerformClick()
+                End Sub
+            Ticker.Start()
+            Main.SecondaryMenuItem.PerformClick()
+        End Using
+        Assert.Equal(0, Opened)
+        Assert.Equal({"alpha;"}, File.ReadAllLines(AppState.AdvisersDirectory).Skip(2))
+        Assert.Equal("alpha", Main.FileList.Items.Cast(Of ListViewItem)().Single().Text)
+        Assert.False(Main.IsDisposed)
     End Sub
 
     <Fact>
@@ -246,13 +273,15 @@ Public Class OtherDialogTests
         If Not Main.CboProfiles.Items.Contains("Fast") Then Main.CboProfiles.Items.Add("Fast")
         Using Profile As New FrmCProfile(), Recorder As New DialogRecorder()
             Profile.Show()
-            For Each Name In {" ", "RegFast", "ChungChung", "RegTurbo"}
+            ' "turbo" clashes with the profile that "RegTurbo" has just made.
+            For Each Name In {" ", "RegFast", "ChungChung", "RegTurbo", "turbo"}
                 Profile.TxtProfileName.Text = Name
                 Profile.BtnOK.PerformClick()
             Next
-            Assert.Equal(3, Recorder.Shown.Count)
+            Assert.Equal(4, Recorder.Shown.Count)
             Assert.NotEqual(Recorder.Shown(0), Recorder.Shown(1))
             Assert.Equal(Recorder.Shown(1), Recorder.Shown(2))
+            Assert.Equal(Recorder.Shown(1), Recorder.Shown(3))
             Assert.NotNull(Registry.CurrentUser.OpenSubKey("Software\SyroDex\Profiles\Turbo"))
         End Using
     End Sub

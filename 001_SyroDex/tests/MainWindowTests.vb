@@ -66,7 +66,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub KeysAndHeaderItemsOpenTheirDialogsHelpAndMessages()
-        File.WriteAllText(AppState.AdvisersDirectory, "")
+        File.Delete(AppState.AdvisersDirectory) ' a first run: Ctrl+S opens the editor all the same
         Using Main As New FrmMain(), Recorder As New DialogRecorder()
             For Each Key In {Keys.V, Keys.P, Keys.T, Keys.D, Keys.S, Keys.U, Keys.A}
                 Reach.Call(Main, "HandleKeyDown", Main, New KeyEventArgs(Keys.Control Or Key))
