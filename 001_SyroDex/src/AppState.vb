@@ -67,6 +67,9 @@ Friend Module AppState
     ''' <summary>True when the user is a standard or power user.</summary>
     Friend Function HasLimitedAccess() As Boolean
         Dim User As New WindowsPrincipal(WindowsIdentity.GetCurrent())
+        ' Mono answers IsInRole for the administrator role only; a signed-in POSIX account is in the
+        ' users group, as every signed-in account is on Windows.
+        If User.Identity.AuthenticationType = "POSIX" AndAlso User.Identity.IsAuthenticated Then Return True
         Return User.IsInRole(WindowsBuiltInRole.User) OrElse User.IsInRole(WindowsBuiltInRole.PowerUser)
     End Function
 End Module

@@ -5,7 +5,7 @@
 Public Class FrmResult
     Inherits Form
 
-    Friend ReadOnly LblMemory As New Label With {.Dock = DockStyle.Top, .Height = 40, .Padding = New Padding(8)}
+    Friend ReadOnly LblMemory As New Label With {.Dock = DockStyle.Top, .Height = 56, .Padding = New Padding(8)}
     Friend ReadOnly TxtLog As New TextBox With {.Dock = DockStyle.Fill, .Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical}
     Private ReadOnly BtnOK As New Button With {.Dock = DockStyle.Bottom, .Text = "&OK", .DialogResult = DialogResult.OK}
 

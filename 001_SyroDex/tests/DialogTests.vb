@@ -20,6 +20,7 @@ Public Class GamesDialogTests
             Games.Show()
             Assert.True(File.Exists(Storage.GamesFile))
             Assert.Equal(ButtonEnabled.False, Games.BtnLaunch.Enabled)
+            Reach.Call(Games, "Games_KeyDown", Games, New KeyEventArgs(Keys.Delete)) ' nothing to remove
             File.WriteAllText(Storage.GamesFile, Game & ";/nowhere/missing.exe;")
             Reach.Call(Games, "UpdateGamesList")
             Assert.Equal("GameOne", Games.LstGames.Items.Cast(Of ListViewItem).Single().Text)
@@ -67,6 +68,38 @@ Public Class GamesDialogTests
             Games.ChkAutoGM.Checked = False
             Games.BtnLaunch.PerformClick()
         End Using
+        Dim Deadline = Date.Now.AddSeconds(5)
+        Do Until File.Exists(Started) OrElse Date.Now > Deadline
+            Threading.Thread.Sleep(100)
+        Loop
+        Assert.True(File.Exists(Started))
+    End Sub
+
+    <Fact>
+    Public Sub PlayWithAutoGameModeRunsThePlayRunThenStartsTheGame()
+        Dim Started = Path.Combine(Path.GetTempPath(), "syrodex-auto-started")
+        File.Delete(Started)
+        File.WriteAllText(Storage.GamesFile, MakeGame("GameAuto", "touch " & Started) & ";")
+        Storage.gcSettings.AutoGM = True
+        Storage.gcSettings.AutoExit = False
+        Storage.gcSettings.Save()
+        SetFlag(-646375846, 0)
+        Dim Main = Global.SyroDex.My.MyProject.Forms.FrmMain, Progress = Global.SyroDex.My.MyProject.Forms.FrmProgress
+        Main.Show()
+        Progress.PBProgress.Value = 0
+        ' Played from the modal dialog, as the user does: Mono disables its owner, the main window.
+        Using Games As New FrmGames(), Ticker As New Timer With {.Interval = 50}
+            AddHandler Ticker.Tick,
+                Sub()
+                    If Not Games.Visible Then Return
+                    Ticker.Stop()
+                    Games.BtnLaunch.PerformClick()
+                    Games.Close()
+                End Sub
+            Ticker.Start()
+            Games.ShowDialog(Main)
+        End Using
+        Assert.Equal(100, Progress.PBProgress.Value)
         Dim Deadline = Date.Now.AddSeconds(5)
         Do Until File.Exists(Started) OrElse Date.Now > Deadline
             Threading.Thread.Sleep(100)

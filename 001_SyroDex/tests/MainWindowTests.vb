@@ -81,6 +81,34 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XGetWindowAttributes Lib "libX11.so.6" (ByVal display As IntPtr, ByVal window As IntPtr, ByVal attributes() As Integer) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal display As IntPtr) As Integer
+
+    ''' <summary>True when X shows the window that Mono's ListView draws its items in (map_state, at int 23 of XWindowAttributes, is IsViewable).</summary>
+    Private Shared Function ShowsItems(list As ListView) As Boolean
+        Dim Items = CType(GetType(ListView).GetField("item_control", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(list), Control)
+        Dim Display = XOpenDisplay(IntPtr.Zero), Attributes(63) As Integer
+        XGetWindowAttributes(Display, Items.Handle, Attributes)
+        XCloseDisplay(Display)
+        Return Attributes(23) = 2
+    End Function
+
+    <Fact>
+    Public Sub InformationListShowsItsGamesAgainAfterFoldingAndCyclingThroughThePanels()
+        SetFlag(-646353045, 0)
+        Using Main As FrmMain = ShownMain()
+            Main.GameCollection.AddRange({"alpha", "beta"})
+            Reach.Call(Main, "ShowGameCollection")
+            For Each Spec In {Main.ApplyButtonSpec, Main.ApplyButtonSpec, Main.FooterButtonSpec, Main.ScanHeaderSpec, Main.TopButtonSpec, Main.ViewHeaderSpec}
+                Spec.PerformClick()
+                Application.DoEvents()
+            Next
+            Assert.Equal(2, OpenPanel(Main))
+            Assert.True(ShowsItems(Main.FileList))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DotsButtonFillsTheBoxFromTheFolderPicker()
         Dim Folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "syrodex-picked")).FullName
@@ -145,9 +173,12 @@ Public Class MainWindowTests
         Using Main As FrmMain = ShownMain(), Recorder As New DialogRecorder(GetType(FrmProgress))
             Main.StartButton.PerformClick()
             Assert.True(AppState.HasFullAccess())
+            Assert.True(AppState.HasLimitedAccess()) ' a signed-in account is a standard user too
             Assert.Equal(Hidden(-646375708), Global.SyroDex.My.MyProject.Forms.FrmProgress.LblProgress.Text)
             Assert.Equal(100, Global.SyroDex.My.MyProject.Forms.FrmProgress.PBProgress.Value)
             Assert.StartsWith("FrmResult", Recorder.Shown.Single())
+            Dim Memory = Global.SyroDex.My.MyProject.Forms.FrmResult.LblMemory ' both its lines fit
+            Assert.True(Memory.Height >= Memory.GetPreferredSize(New Size(Memory.Width, 0)).Height)
             Assert.NotEqual(0, AppState.LogBuilder.Length)
             Assert.True(Main.Visible OrElse Not Main.IsDisposed)
         End Using

@@ -78,6 +78,11 @@ namespace ComponentFactory.Krypton.Toolkit
     {
         public KryptonButton() { Values = new ControlValues(this, img => { Image = img; ImageAlign = ContentAlignment.MiddleLeft; TextImageRelation = TextImageRelation.ImageBeforeText; }); }
         public ControlValues Values { get; }
+        /// <summary>
+        /// Raises Click on a shown button, as a click does. Mono disables the owner of a modal dialog while
+        /// Windows leaves it enabled, so the enabled state of the form is not asked.
+        /// </summary>
+        public new void PerformClick() { if (Visible) OnClick(EventArgs.Empty); }
         public PaletteState StateNormal { get; } = new PaletteState();
         public PaletteState StatePressed { get; } = new PaletteState();
         public PaletteState StateTracking { get; } = new PaletteState();
@@ -213,13 +218,22 @@ namespace ComponentFactory.Krypton.Toolkit
         private readonly KryptonHeader header = new KryptonHeader { Dock = DockStyle.Top, Height = 28 };
         public KryptonHeaderGroup()
         {
+            Panel.Dock = DockStyle.None;
             Controls.Add(Panel);
             Controls.Add(header);
             ButtonSpecs = header.ButtonSpecs;
         }
         public KryptonGroupPanel Panel { get; } = new KryptonGroupPanel();
-        /// <summary>Sizes the panel at once, even while layout is suspended, so that its children anchor to its real size.</summary>
-        protected override void OnSizeChanged(EventArgs e) { Panel.Bounds = new Rectangle(0, header.Height, ClientSize.Width, Math.Max(0, ClientSize.Height - header.Height)); base.OnSizeChanged(e); }
+        /// <summary>
+        /// Sizes the panel at once, even while layout is suspended, so that its children anchor to its real size.
+        /// Folded to its header, the panel keeps its size below the header, out of view: Mono's ListView shrunk
+        /// to no height shows no items when it grows again.
+        /// </summary>
+        protected override void OnSizeChanged(EventArgs e)
+        {
+            Panel.Bounds = new Rectangle(0, header.Height, ClientSize.Width, ClientSize.Height > header.Height ? ClientSize.Height - header.Height : Panel.Height);
+            base.OnSizeChanged(e);
+        }
         public ControlValues ValuesPrimary => header.Values;
         public ButtonSpecCollection ButtonSpecs { get; }
         public bool AllowButtonSpecToolTips { get; set; }
@@ -267,8 +281,8 @@ namespace ComponentFactory.Krypton.Toolkit
         public ContextMenuStrip ContextMenuStrip { get; set; }
         public KryptonContextMenu KryptonContextMenu { get; set; }
 
-        /// <summary>Raises Click, as a user's click on the button does (menus open only on a real click).</summary>
-        public void PerformClick() => Click?.Invoke(this, EventArgs.Empty);
+        /// <summary>Raises Click while the spec is enabled, as a user's click on the button does (menus open only on a real click).</summary>
+        public void PerformClick() { if (enabled != ButtonEnabled.False) Click?.Invoke(this, EventArgs.Empty); }
 
         internal void AttachTo(Control host, int height)
         {
