@@ -12,6 +12,12 @@ runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tool
 home=$(mktemp -d)   # each run starts with an empty Documents folder and Mono registry
 status=0
 for tests in 001_SyroDex/tests/bin/Debug/SyroDex.Tests.dll 002_GFEngine/tests/bin/Debug/GFEngine.Tests.dll 003_GFTray/tests/bin/Debug/GFTray.Tests.dll; do
-  HOME="$home" MONO_IOMAP=all timeout 600 xvfb-run -a mono "$runner" "$tests" -parallel none -noshadow || status=1
+  # Xvfb now and then refuses a new connection ("Could not open display"): such a run starts again.
+  for try in 1 2 3; do
+    rc=0; HOME="$home" MONO_IOMAP=all timeout 600 xvfb-run -a mono "$runner" "$tests" -parallel none -noshadow > "$home/run.log" 2>&1 || rc=$?
+    cat "$home/run.log"
+    grep -q "Could not open display" "$home/run.log" || break
+  done
+  [ $rc -eq 0 ] || status=1
 done
 exit $status
