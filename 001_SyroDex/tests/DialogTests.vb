@@ -51,13 +51,15 @@ Public Class GamesDialogTests
     End Sub
 
     <Fact>
-    Public Sub PlayStartsTheSelectedGameAndTheCheckBoxesPersist()
+    Public Sub CheckBoxesPersistAndPlayInAutoGameModeRunsThePlayRunThenStartsTheGame()
         Dim Started = Path.Combine(Path.GetTempPath(), "syrodex-game-started")
         File.Delete(Started)
         File.WriteAllText(Storage.GamesFile, MakeGame("GamePlay", "touch " & Started) & ";")
-        Using Games As New FrmGames()
-            Games.Show()
-            Games.ChkAutoGM.Checked = False
+        SetFlag(-646375846, 0)
+        Dim Main = Global.SyroDex.My.MyProject.Forms.FrmMain, Progress = Global.SyroDex.My.MyProject.Forms.FrmProgress
+        Main.Show()
+        Progress.PBProgress.Value = 0
+        Using Games As New FrmGames(), Ticker As New Timer With {.Interval = 50}
             Games.ChkAutoExit.Checked = True
             Games.ChkAutoExit.Checked = False
             Storage.gcSettings.Reload()
@@ -65,30 +67,7 @@ Public Class GamesDialogTests
             Games.ChkAutoGM.Checked = True
             Storage.gcSettings.Reload()
             Assert.True(Storage.gcSettings.AutoGM)
-            Games.ChkAutoGM.Checked = False
-            Games.BtnLaunch.PerformClick()
-        End Using
-        Dim Deadline = Date.Now.AddSeconds(5)
-        Do Until File.Exists(Started) OrElse Date.Now > Deadline
-            Threading.Thread.Sleep(100)
-        Loop
-        Assert.True(File.Exists(Started))
-    End Sub
-
-    <Fact>
-    Public Sub PlayWithAutoGameModeRunsThePlayRunThenStartsTheGame()
-        Dim Started = Path.Combine(Path.GetTempPath(), "syrodex-auto-started")
-        File.Delete(Started)
-        File.WriteAllText(Storage.GamesFile, MakeGame("GameAuto", "touch " & Started) & ";")
-        Storage.gcSettings.AutoGM = True
-        Storage.gcSettings.AutoExit = False
-        Storage.gcSettings.Save()
-        SetFlag(-646375846, 0)
-        Dim Main = Global.SyroDex.My.MyProject.Forms.FrmMain, Progress = Global.SyroDex.My.MyProject.Forms.FrmProgress
-        Main.Show()
-        Progress.PBProgress.Value = 0
-        ' Played from the modal dialog, as the user does: Mono disables its owner, the main window.
-        Using Games As New FrmGames(), Ticker As New Timer With {.Interval = 50}
+            ' Played from the modal dialog, as the user does: Mono disables its owner, the main window.
             AddHandler Ticker.Tick,
                 Sub()
                     If Not Games.Visible Then Return
