@@ -67,7 +67,8 @@ Public Class FrmCProfile
 
     Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
 
-        If String.IsNullOrWhiteSpace(Me.TxtProfileName.Text) Then
+        ' The name is checked as it will be stored, without "Reg" (see below).
+        If String.IsNullOrWhiteSpace(Me.TxtProfileName.Text.Replace("Reg", String.Empty)) Then
             MessageBox.Show("Vui lòng nhập vào tên cấu hình", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.TxtProfileName.Focus()
             Exit Sub
@@ -95,7 +96,8 @@ Public Class FrmCProfile
 
         Dim KSyroDex As RegistryKey = Registry.CurrentUser.OpenSubKey(GAME_REGISTRY, True)
 
-        KSyroDex.CreateSubKey(Me.TxtProfileName.Text.Trim, RegistryKeyPermissionCheck.Default, RegistryOptions.None)
+        KSyroDex.CreateSubKey(Me.TxtProfileName.Text.Trim, RegistryKeyPermissionCheck.Default, RegistryOptions.None).Close()
+        KSyroDex.Close()
         FrmMain.CboProfiles.Items.Add(Me.TxtProfileName.Text.Trim)
 
         ' Setting DialogResult closes the dialog as OK; the error paths above exit without it, so

@@ -24,9 +24,9 @@ Partial Public Class FrmAdviser
 
         ' Create an automatic backup for today if there is none yet.
         If Not IO.Directory.Exists(AppState.EditorDirectory) Then IO.Directory.CreateDirectory(AppState.EditorDirectory)
-        ' Month, day and year are joined without padding or separators. Month 3 and day 14 give a
-        ' name starting with 314, followed by the four-digit year and .reg.
-        Dim AutoFile As String = AppState.EditorDirectory & "\" & Date.Today.Month & Date.Today.Day & Date.Today.Year & ".reg"
+        ' Month and day are padded to two digits, so 1 November and 11 January get different
+        ' names: 03142026.reg for 14 March 2026.
+        Dim AutoFile As String = AppState.EditorDirectory & "\" & Date.Today.ToString("MMddyyyy") & ".reg"
         ' Written only when no file for today exists. There is at most one automatic backup per
         ' day, and it holds the values from the first time the dialog opened that day.
         If Not IO.File.Exists(AutoFile) Then MakeBackup(AutoFile)
@@ -497,17 +497,17 @@ Partial Public Class FrmAdviser
             If MessageBox.Show(EmbeddedResourceText.GetString(-646352286), My.Application.Info.Description, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions), False) = DialogResult.Yes Then
                 Try
                     ' The chosen file name is placed between two fixed strings to build the
-                    ' command line. Shell is called with Wait False, so it returns before the
-                    ' import finishes. The success message and the refresh below can therefore run
-                    ' before the new values are in the registry. The Catch only covers Shell
+                    ' command line. Shell waits for the import to finish, so the success message
+                    ' and the refresh below see the new values. The Catch only covers Shell
                     ' failing to start.
-                    Shell(EmbeddedResourceText.GetString(-646352293) & OpenDlg.FileName & EmbeddedResourceText.GetString(-646352206), AppWinStyle.Hide, False)
+                    Shell(EmbeddedResourceText.GetString(-646352293) & OpenDlg.FileName & EmbeddedResourceText.GetString(-646352206), AppWinStyle.Hide, True)
                     MessageBox.Show(EmbeddedResourceText.GetString(-646352198), My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions), False)
                 Catch ex As Exception
                     MessageBox.Show(EmbeddedResourceText.GetString(-646352146), My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions), False)
                 End Try
                 ' This reselects the first tweak so the panel rereads the registry. If that node
-                ' is already selected, TreeView raises no AfterSelect and the panel is not reread.
+                ' is already selected, TreeView raises no AfterSelect, so the panel is reread here.
+                If TreeCategories.SelectedNode Is TreeCategories.Nodes(0).Nodes(0) Then ChooseTweak(TreeCategories, New TreeViewEventArgs(TreeCategories.SelectedNode))
                 TreeCategories.SelectedNode = TreeCategories.Nodes(0).Nodes(0)
             End If
         End If
@@ -542,7 +542,8 @@ Partial Public Class FrmAdviser
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646361972), EmbeddedResourceText.GetString(-646361796), 1, Microsoft.Win32.RegistryValueKind.DWord)
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646361972), EmbeddedResourceText.GetString(-646361896), 1, Microsoft.Win32.RegistryValueKind.DWord)
             My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646357857), EmbeddedResourceText.GetString(-646352362), "400", Microsoft.Win32.RegistryValueKind.String)
-            ' Start off again with the first tree node.
+            ' Start off again with the first tree node; one already selected raises no AfterSelect.
+            If TreeCategories.SelectedNode Is TreeCategories.Nodes(0).Nodes(0) Then ChooseTweak(TreeCategories, New TreeViewEventArgs(TreeCategories.SelectedNode))
             TreeCategories.SelectedNode = TreeCategories.Nodes(0).Nodes(0)
             MessageBox.Show(EmbeddedResourceText.GetString(-646352198), My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions), False)
         End If
@@ -551,8 +552,7 @@ Partial Public Class FrmAdviser
     Private Sub BtnBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBackup.Click
         If Not IO.Directory.Exists(AppState.EditorDirectory) Then IO.Directory.CreateDirectory(AppState.EditorDirectory)
         SaveDlg.InitialDirectory = AppState.EditorDirectory
-        ' DefaultExt on SaveDlg adds .reg to this suggested name; the date parts are joined the
-        ' same way as the automatic backup.
+        ' DefaultExt on SaveDlg adds .reg to this suggested name.
         SaveDlg.FileName = "Backup_" & Date.Today.Month & Date.Today.Day & Date.Today.Year
         If SaveDlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then MakeBackup(SaveDlg.FileName)
     End Sub

@@ -98,6 +98,8 @@ Public Class FrmDefrag
             App.Kill()
         Catch ex As Exception
         End Try
+        ' The Id is not used again: a later close must not end whatever process gets it next.
+        MyPid = 0
 
         'We don't want to have the form window when a next Use this Form
         Me.Size = New Size(Me.MinimumSize.Width, Me.MinimumSize.Height)
@@ -124,13 +126,11 @@ Public Class FrmDefrag
 #Region " Defragmentation (Background Worker) "
 
     ''' <summary>
-    ''' Runs off the UI thread and stops when the defragmenter's output ends, the form sets
+    ''' Runs off the UI thread, setting the label and bar through Invoke, and stops when the defragmenter's output ends, the form sets
     ''' StopDefrag, or cancellation is pending. An empty folder returns before any process starts,
     ''' so the completed handler reports success.
     ''' </summary>
     Private Sub BWDefrag_DoWork(ByVal Sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWDefrag.DoWork
-
-        Control.CheckForIllegalCrossThreadCalls = False
 
         Dim myOutput As String, DefragFiles As Integer, liImageCount As Integer, BlockModeOK As Boolean
 
@@ -185,23 +185,27 @@ Public Class FrmDefrag
 
             ' Only lines that differ from the label are counted, so a repeated line does not
             ' advance the bar.
-            If myOutput.StartsWith("Defragmenting") _
-            AndAlso LblDefrag.Text <> myOutput Then
+            Me.Invoke(Sub()
+                If myOutput.StartsWith("Defragmenting") _
+                AndAlso LblDefrag.Text <> myOutput Then
 
-                LblDefrag.Text = myOutput
+                    LblDefrag.Text = myOutput
 
-                If BlockModeOK = True Then
-                    liImageCount += 1
-                    ' Progress is the share of files seen so far, for example 3 of 12 files gives
-                    ' 25.
-                    PBDefrag.Value = CInt(liImageCount / DefragFiles * 100)
+                    If BlockModeOK = True Then
+                        liImageCount += 1
+                        ' Progress is the share of files seen so far, for example 3 of 12 files gives
+                        ' 25.
+                        PBDefrag.Value = CInt(liImageCount / DefragFiles * 100)
+                    End If
+
                 End If
-
-            End If
+            End Sub)
         End While
 
         'No need anymore of DefragLog, we hide it using .close
         DefragLog.Close()
+        ' The defragmenter has ended, so its Id may soon belong to another process.
+        MyPid = 0
 
     End Sub
 

@@ -68,7 +68,8 @@ Public Class FrmEditor
     End Sub
 
     Private Sub TxtAddItem_TextChanged(sender As Object, e As EventArgs) Handles TxtAddItem.TextChanged
-        If Not String.IsNullOrWhiteSpace(TxtAddItem.Text) Then
+        ' Semicolons are dropped on Add, so text of only semicolons adds nothing.
+        If Not String.IsNullOrWhiteSpace(TxtAddItem.Text.Replace(";", String.Empty)) Then
             BtnAdd.Enabled = True
         Else
             BtnAdd.Enabled = False

@@ -10,14 +10,14 @@ Partial Public Class FrmGames
     ''' the ANSI code page; SHGetFileInfo's path is passed as a plain ANSI string, which may be
     ''' Nothing (Mono can't pass Nothing as VB's by-reference string).
     ''' </summary>
-    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal HIcon As Integer) As Integer
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
-    Private Declare Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfoA" (<MarshalAs(UnmanagedType.LPStr)> ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As FrmMain.ShellFileInfo, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As Integer
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal HIcon As IntPtr) As Integer
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As IntPtr) As Integer
+    Private Declare Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfoA" (<MarshalAs(UnmanagedType.LPStr)> ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As FrmMain.ShellFileInfo, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As IntPtr
     ''' <summary>
     ''' Slot 0 holds the large and slot 1 the small system image list handle filled in at load; slot
     ''' 2 is never written.
     ''' </summary>
-    Private iIcon(2) As Integer
+    Private iIcon(2) As IntPtr
     Public Sub New()
 
         ' This call is required by the Windows Form Designer.
@@ -237,6 +237,8 @@ Partial Public Class FrmGames
     End Sub
 
     Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelete.Click
+        ' Only a selected game is removed; with none selected the index would point at the first.
+        If Me.LstGames.SelectedIndices.Count = 0 Then Exit Sub
         Dim arLi As Integer
         Dim ItemSel As Integer
         For ItemSel = 0 To Me.LstGames.SelectedIndices.Count - 1
@@ -344,7 +346,7 @@ Partial Public Class FrmGames
         Dim GFI As FrmMain.ShellFileInfo
         Dim GfiSize As Integer = Marshal.SizeOf(GFI)
         ' The icon flag also makes SHGetFileInfo fill iIcon, the file's index in the system image
-        ' list used below.
+        ' list used below, and create an icon, which is destroyed once the index is read.
         Dim uFlags As Integer = &H100
         If Not File.Exists(GamesFile) Then
             If Not Directory.Exists(WorkingPath) Then Directory.CreateDirectory(WorkingPath)
@@ -366,6 +368,7 @@ Partial Public Class FrmGames
                     If (File.Exists(arr(GMVc).Trim())) Then
                         Dim szPath As String = arr(GMVc).Trim()
                         SHGetFileInfo(szPath, 0, GFI, GfiSize, uFlags)
+                        DestroyIcon(GFI.IconHandle)
                         Dim ExDir As String = Path.GetDirectoryName(arr(GMVc).Trim())
                         Dim DIrInfo As New DirectoryInfo(ExDir)
                         Dim LsVitm As New ListViewItem
@@ -394,16 +397,19 @@ Partial Public Class FrmGames
         End If
     End Sub
     ''' <summary>
-    ''' Runs on the BackgroundWorker thread and reads the selection the same way as the click
-    ''' handlers, so it defragments the folder of the last selected game.
+    ''' Runs on the BackgroundWorker thread and reads the selection, on the UI thread, the same way
+    ''' as the click handlers, so it defragments the folder of the last selected game.
     ''' </summary>
     Private Sub Defrag2()
         Dim arLi2 As Integer
         Dim ItemSel2 As Integer
-        For ItemSel2 = 0 To Me.LstGames.SelectedIndices.Count - 1
-            arLi2 = Me.LstGames.SelectedIndices.Item(ItemSel2)
-        Next ItemSel2
-        Dim ExecDir2 As String = Path.GetDirectoryName(Me.LstGames.Items(arLi2).SubItems(1).Text)
+        Dim ExecDir2 As String = Nothing
+        Me.Invoke(Sub()
+                      For ItemSel2 = 0 To Me.LstGames.SelectedIndices.Count - 1
+                          arLi2 = Me.LstGames.SelectedIndices.Item(ItemSel2)
+                      Next ItemSel2
+                      ExecDir2 = Path.GetDirectoryName(Me.LstGames.Items(arLi2).SubItems(1).Text)
+                  End Sub)
         Try
             Dim process2 As New Process()
             process2.StartInfo.FileName = Application.StartupPath & "\Tools\BTDefrag.exe"

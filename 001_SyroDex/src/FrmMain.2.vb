@@ -244,9 +244,11 @@ Partial Public Class FrmMain
     Private Sub StartBackgroundWork(sender As Object, e As EventArgs)
 
         ' RunWorkerAsync throws InvalidOperationException while the worker is busy, so any earlier
-        ' run has to finish first.
+        ' run has to finish first. IsBusy clears in the completion that this thread runs, so the
+        ' wait lets it run.
         If ScanWorker.IsBusy Then
             Do
+                Application.DoEvents()
             Loop Until Not ScanWorker.IsBusy
         End If
 

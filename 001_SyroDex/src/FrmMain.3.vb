@@ -9,7 +9,7 @@ Partial Public Class FrmMain
     ''' </summary>
     <StructLayout(LayoutKind.Sequential)> _
 Friend Structure ShellFileInfo
-        Dim IconHandle As Integer
+        Dim IconHandle As IntPtr
         Dim IconIndex As Integer
         Dim Attributes As Integer
         ''' <summary>

@@ -226,7 +226,7 @@ Partial Public Class FrmMain : Inherits Form
     End Sub
 
     Private Sub HandleEsClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' With no game selected, Play, Defrag and Remove act on the first game of the list.
+        ' With no game selected, Play and Defrag act on the first game of the list; Remove does nothing.
         FrmGames.LstGames.SelectedIndices.Clear()
         FrmGames.ShowDialog(Me)
         ' ShowDialog blocks, so the merge sees whatever the dialog changed.

@@ -40,10 +40,10 @@ Friend NotInheritable Class ListViewItemComparer : Implements IComparer
         End If
 
         If Order = SortOrder.Ascending Then
-            ' Cells compare by value only when both parse as numbers, so "9" sorts before "10". A
-            ' mixed pair falls back to text order.
+            ' Cells compare by value only when both parse as numbers, so "9" sorts before "10" and
+            ' "1.2" before "1.5". A mixed pair falls back to text order.
             If IsNumeric(textX) AndAlso IsNumeric(textY) Then
-                Return CInt(textX).CompareTo(CInt(textY))
+                Return CDbl(textX).CompareTo(CDbl(textY))
             End If
             Return String.Compare(textX, textY)
         End If
@@ -51,7 +51,7 @@ Friend NotInheritable Class ListViewItemComparer : Implements IComparer
         ' Any order other than Ascending, including None, sorts descending by swapping the
         ' operands.
         If IsNumeric(textX) AndAlso IsNumeric(textY) Then
-            Return CInt(textY).CompareTo(CInt(textX))
+            Return CDbl(textY).CompareTo(CDbl(textX))
         Else
             Return String.Compare(textY, textX)
         End If

@@ -25,6 +25,8 @@ Public Class GamesDialogTests
             Reach.Call(Games, "UpdateGamesList")
             Assert.Equal("GameOne", Games.LstGames.Items.Cast(Of ListViewItem).Single().Text)
             Assert.Equal(ButtonEnabled.True, Games.BtnDefrag.Enabled)
+            Reach.Call(Games, "Games_KeyDown", Games, New KeyEventArgs(Keys.Delete)) ' none selected
+            Assert.Single(Games.LstGames.Items)
             Games.LstGames.Items(0).Selected = True
             Reach.Call(Games, "Games_KeyDown", Games, New KeyEventArgs(Keys.Delete))
             Assert.Empty(Games.LstGames.Items)
@@ -166,7 +168,7 @@ Public Class OtherDialogTests
             Adviser.Show()
             Application.DoEvents()
             Dim Today = Date.Today
-            Assert.True(File.Exists(AppState.EditorDirectory & "\" & Today.Month & Today.Day & Today.Year & ".reg"))
+            Assert.True(File.Exists(AppState.EditorDirectory & "\" & Today.ToString("MMddyyyy") & ".reg"))
             Assert.Equal("Mouse Acceleration", Adviser.LblTweakTitle.Text)
             Assert.Equal(Hidden(-646358088), Adviser.LblTweakDescription.Text)
             Assert.False(Adviser.ChkTweakApply.Checked)
@@ -302,6 +304,8 @@ Public Class OtherDialogTests
     Public Sub ComparerSortsNumbersByValueTextByTextShortRowsAsEmptyAndDescendingUnlessAscending()
         Dim Up As New ListViewItemComparer(1, SortOrder.Ascending), Down As New ListViewItemComparer(1, SortOrder.None)
         Assert.True(Up.Compare(New ListViewItem({"a", "9"}), New ListViewItem({"b", "10"})) < 0)
+        Assert.True(Up.Compare(New ListViewItem({"a", "3000000000"}), New ListViewItem({"b", "1.5"})) > 0)
+        Assert.True(Up.Compare(New ListViewItem({"a", "1.2"}), New ListViewItem({"b", "1.5"})) < 0)
         Assert.True(Up.Compare(New ListViewItem({"a", "9"}), New ListViewItem({"b", "10x"})) > 0)
         Assert.True(Up.Compare(New ListViewItem("a"), New ListViewItem({"b", "x"})) < 0)
         Assert.True(Down.Compare(New ListViewItem({"a", "9"}), New ListViewItem({"b", "10"})) > 0)

@@ -171,6 +171,7 @@ Public Class MainWindowTests
         SetFlag(-646375846, 1)
         SetFlag(-646375733, 0)
         Using Main As FrmMain = ShownMain(), Recorder As New DialogRecorder(GetType(FrmProgress))
+            Main.ScanWorker.RunWorkerAsync() ' an earlier run, still busy when PLAY is pressed
             Main.StartButton.PerformClick()
             Assert.True(AppState.HasFullAccess())
             Assert.True(AppState.HasLimitedAccess()) ' a signed-in account is a standard user too
