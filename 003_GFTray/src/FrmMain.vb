@@ -32,7 +32,7 @@ Partial Public Class FrmMain
 
 #Region "API Imports"
     <DllImport("user32", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)>
-    Private Shared Function GetAsyncKeyState(ByVal vKey As Long) As Integer
+    Private Shared Function GetAsyncKeyState(ByVal vKey As Integer) As Integer
     End Function
 
     <DllImport("user32", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)>
@@ -351,6 +351,8 @@ Partial Public Class FrmMain
             Catch ex As Exception
                 'Do Nothing (Real-Time System Process)
             End Try
+            ' Releases the handle that Z.Handle opened.
+            Z.Dispose()
         Next
     End Sub
 

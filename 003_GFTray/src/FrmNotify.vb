@@ -20,7 +20,7 @@ Public Class FrmNotify
         ' A -1 in either coordinate means no saved position, so the form goes to the bottom-right
         ' of the working area.
         If NativeMethods.FormX = -1 OrElse NativeMethods.FormY = -1 Then ' Set to default location
-            Me.Location = New Point(My.Computer.Screen.WorkingArea.Width - Me.Size.Width, My.Computer.Screen.WorkingArea.Height - Me.Size.Height)
+            Me.Location = New Point(My.Computer.Screen.WorkingArea.Right - Me.Size.Width, My.Computer.Screen.WorkingArea.Bottom - Me.Size.Height)
         Else
             Me.Location = New Point(NativeMethods.FormX, NativeMethods.FormY)
         End If

@@ -85,10 +85,10 @@ Public Class TrayTests
         Using Notify As New FrmNotify()
             [Call](Notify, "FrmNotify_Load", Notify, EventArgs.Empty)
             Dim Area = My.Computer.Screen.WorkingArea
-            Assert.Equal(New Point(Area.Width - Notify.Width, Area.Height - Notify.Height), Notify.Location)
+            Assert.Equal(New Point(Area.Right - Notify.Width, Area.Bottom - Notify.Height), Notify.Location)
             [Call](Notify, "DragStart", Notify.LblHdr, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
             [Call](Notify, "Drag_Form", Notify.LblHdr, New MouseEventArgs(MouseButtons.Left, 0, 25, 15, 0))
-            Assert.NotEqual(New Point(Area.Width - Notify.Width, Area.Height - Notify.Height), Notify.Location)
+            Assert.NotEqual(New Point(Area.Right - Notify.Width, Area.Bottom - Notify.Height), Notify.Location)
             [Call](Notify, "CloseNotify", Notify, EventArgs.Empty)
             Assert.Equal(0.0, Notify.Opacity)
         End Using

@@ -57,7 +57,7 @@ int GetWindowThreadProcessId(intptr_t hwnd, int *pid)
     return 0;
 }
 
-static KeySym keysym_for(long vk)
+static KeySym keysym_for(int vk)
 {
     if (vk >= 'A' && vk <= 'Z') return XK_a + (vk - 'A');
     if (vk >= '0' && vk <= '9') return XK_0 + (vk - '0');
@@ -76,7 +76,7 @@ static int key_down(Display *d, const char keys[32], KeySym sym)
 }
 
 /* user32: whether the key is down now (high bit set), read with XQueryKeymap. */
-int GetAsyncKeyState(long vk)
+int GetAsyncKeyState(int vk)
 {
     Display *d = display();
     char keys[32];
@@ -92,11 +92,11 @@ int GetAsyncKeyState(long vk)
 }
 
 /* user32 */
-int SendMessageA(intptr_t hwnd, int msg, int wparam, int lparam) { return 0; }
-int DestroyIcon(int icon) { return 1; }
+int SendMessageA(intptr_t hwnd, int msg, int wparam, intptr_t lparam) { return 0; }
+int DestroyIcon(intptr_t icon) { return 1; }
 
 /* shell32: no system image list here; the record's icon index stays 0. */
-int SHGetFileInfoA(const char *path, int attributes, void *info, int size, int flags) { return 0; }
+intptr_t SHGetFileInfoA(const char *path, int attributes, void *info, int size, int flags) { return 0; }
 void SHChangeNotify(unsigned int event, unsigned int flags, intptr_t item1, intptr_t item2) { }
 
 /* kernel32 */
