@@ -126,9 +126,9 @@ Public Class FrmDefrag
 #Region " Defragmentation (Background Worker) "
 
     ''' <summary>
-    ''' Runs off the UI thread, setting the label and bar through Invoke, and stops when the defragmenter's output ends, the form sets
-    ''' StopDefrag, or cancellation is pending. An empty folder returns before any process starts,
-    ''' so the completed handler reports success.
+    ''' Runs off the UI thread, setting the label and bar through Invoke, and stops when the
+    ''' defragmenter's output ends, the form sets StopDefrag, or cancellation is pending. An empty
+    ''' folder returns before any process starts, so the completed handler reports success.
     ''' </summary>
     Private Sub BWDefrag_DoWork(ByVal Sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWDefrag.DoWork
 
@@ -193,8 +193,8 @@ Public Class FrmDefrag
 
                     If BlockModeOK = True Then
                         liImageCount += 1
-                        ' Progress is the share of files seen so far, for example 3 of 12 files gives
-                        ' 25.
+                        ' Progress is the share of files seen so far, for example 3 of 12 files
+                        ' gives 25.
                         PBDefrag.Value = CInt(liImageCount / DefragFiles * 100)
                     End If
 
