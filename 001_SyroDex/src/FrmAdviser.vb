@@ -552,8 +552,9 @@ Partial Public Class FrmAdviser
     Private Sub BtnBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBackup.Click
         If Not IO.Directory.Exists(AppState.EditorDirectory) Then IO.Directory.CreateDirectory(AppState.EditorDirectory)
         SaveDlg.InitialDirectory = AppState.EditorDirectory
-        ' DefaultExt on SaveDlg adds .reg to this suggested name.
-        SaveDlg.FileName = "Backup_" & Date.Today.Month & Date.Today.Day & Date.Today.Year
+        ' DefaultExt on SaveDlg adds .reg to this suggested name; the date is padded the same way
+        ' as the automatic backup's.
+        SaveDlg.FileName = "Backup_" & Date.Today.ToString("MMddyyyy")
         If SaveDlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then MakeBackup(SaveDlg.FileName)
     End Sub
 
