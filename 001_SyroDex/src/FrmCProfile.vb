@@ -22,7 +22,7 @@ Public Class FrmCProfile
 
     End Sub
 
-    Private Sub frmCreateProfile(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub FrmCProfile_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
         Me.TxtProfileName.Text = String.Empty
         Me.TxtProfileName.Focus()
@@ -33,7 +33,7 @@ Public Class FrmCProfile
 
 #Region "Help"
 
-    Private Sub frmCreateProfile(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmCProfile_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         If (e.KeyCode = Keys.F1) Then
 
@@ -48,7 +48,7 @@ Public Class FrmCProfile
 
     End Sub
 
-    Private Sub frmCreateProfile(sender As Object, e As CancelEventArgs) Handles MyBase.HelpButtonClicked
+    Private Sub FrmCProfile_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles MyBase.HelpButtonClicked
 
 
         If File.Exists(Application.StartupPath & HELP_CHM) Then

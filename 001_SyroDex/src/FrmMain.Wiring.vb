@@ -29,11 +29,11 @@ Partial Public Class FrmMain
         AddHandler FormClosing, AddressOf HandleFormClosing
         AddHandler RefreshTimer.Tick, AddressOf HandleFadeTick
 
-        AddHandler TopButtonSpec.Click, AddressOf SelectFirstTheme
-        AddHandler ViewHeaderSpec.Click, AddressOf SelectSecondTheme
-        AddHandler ApplyButtonSpec.Click, AddressOf SelectThirdTheme
-        AddHandler FooterButtonSpec.Click, AddressOf SelectFourthTheme
-        AddHandler ScanHeaderSpec.Click, AddressOf SelectFifthTheme
+        AddHandler TopButtonSpec.Click, AddressOf SelectFirstPanel
+        AddHandler ViewHeaderSpec.Click, AddressOf SelectSecondPanel
+        AddHandler ApplyButtonSpec.Click, AddressOf SelectThirdPanel
+        AddHandler FooterButtonSpec.Click, AddressOf SelectFourthPanel
+        AddHandler ScanHeaderSpec.Click, AddressOf SelectFifthPanel
 
         AddHandler HelpButtonSpec.Click, AddressOf BrowseFolder
         AddHandler RunButton.Click, AddressOf ApplyInstallPath
@@ -48,12 +48,12 @@ Partial Public Class FrmMain
         AddHandler BackButton.Click, AddressOf OpenContactPage
         AddHandler ConfirmButton.Click, AddressOf OpenUpdatesPage
 
-        AddHandler ExitSpec.Click, AddressOf HandleEpClick
-        AddHandler SecondaryMenuItem.Click, AddressOf HandleEkClick
-        AddHandler StopButtonSpec.Click, AddressOf HandleEsClick
-        AddHandler ScanButtonSpec.Click, AddressOf HandleEtClick
-        AddHandler QuinaryMenuItem.Click, AddressOf HandleEuClick
-        AddHandler BrowseButtonSpec.Click, AddressOf HandleEjClick
+        AddHandler ExitSpec.Click, AddressOf HandleCreateProfileClick
+        AddHandler SecondaryMenuItem.Click, AddressOf HandleEditorClick
+        AddHandler StopButtonSpec.Click, AddressOf HandleGamesClick
+        AddHandler ScanButtonSpec.Click, AddressOf HandleAboutClick
+        AddHandler QuinaryMenuItem.Click, AddressOf HandleUpgradeClick
+        AddHandler BrowseButtonSpec.Click, AddressOf HandleAdviserClick
         AddHandler PrimaryMenuItem.Click, AddressOf HandleHelpClick
         AddHandler TertiaryMenuItem.Click, AddressOf HandleOpenProcessClick
         AddHandler QuaternaryMenuItem.Click, AddressOf HandleOpenStartupFileClick
@@ -96,8 +96,8 @@ Partial Public Class FrmMain
         End Get
     End Property
 
-    ''' <summary>The fifth panel's twin of CollapseHeaderThree.</summary>
-    Private Sub CollapseHeaderFour()
+    ''' <summary>The fifth panel's twin of CollapsePanelFour.</summary>
+    Private Sub CollapsePanelFive()
         StatusHeaderGroup.Size = New Size(Me.StatusHeaderGroup.Size.Width, 28)
 
         ScanHeaderSpec.Type = PaletteButtonSpecStyle.RibbonExpand

@@ -212,11 +212,11 @@ Partial Public Class FrmMain : Inherits Form
         End If
     End Sub
 
-    Private Sub HandleEpClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleCreateProfileClick(ByVal sender As Object, ByVal e As System.EventArgs)
         FrmCProfile.ShowDialog(Me)
     End Sub
 
-    Private Sub HandleEkClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleEditorClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Until the first close writes it, the game-list file does not exist: the editor opens empty.
         If Not File.Exists(AppState.AdvisersDirectory) Then File.Create(AppState.AdvisersDirectory).Close()
         FrmEditor.FilePath = AppState.AdvisersDirectory
@@ -225,7 +225,7 @@ Partial Public Class FrmMain : Inherits Form
         ShowGameCollection()
     End Sub
 
-    Private Sub HandleEsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleGamesClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ' With no game selected, Play and Defrag act on the first game of the list; Remove does nothing.
         FrmGames.LstGames.SelectedIndices.Clear()
         FrmGames.ShowDialog(Me)
@@ -233,7 +233,7 @@ Partial Public Class FrmMain : Inherits Form
         MergeGameCollection()
     End Sub
 
-    Private Sub HandleEtClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleAboutClick(ByVal sender As Object, ByVal e As System.EventArgs)
         FrmAbout.ShowDialog(Me)
     End Sub
 
@@ -255,7 +255,7 @@ Partial Public Class FrmMain : Inherits Form
         End Try
     End Sub
 
-    Private Sub HandleEuClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleUpgradeClick(ByVal sender As Object, ByVal e As System.EventArgs)
         FrmUpgrade.ShowDialog(Me)
     End Sub
 
@@ -267,7 +267,7 @@ Partial Public Class FrmMain : Inherits Form
         End Try
     End Sub
 
-    Private Sub HandleEjClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleAdviserClick(ByVal sender As Object, ByVal e As System.EventArgs)
         FrmAdviser.ShowDialog(Me)
     End Sub
 
@@ -279,86 +279,86 @@ Partial Public Class FrmMain : Inherits Form
     ''' panel moves on to the next panel, wrapping from the fifth back to the first. So exactly one
     ''' panel stays open.
     ''' </summary>
-    Private Sub SelectFirstTheme(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SelectFirstPanel(ByVal sender As Object, ByVal e As System.EventArgs)
         If TopButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-            CollapseHeaderOne()
-            ExpandHeaderOneShowButtons()
+            CollapsePanelOne()
+            ExpandPanelTwo()
         Else
             ' The panel being opened cannot be the open one in this branch, so the chain leaves it
             ' out.
             If ViewHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderOneHideButtons()
+                CollapsePanelTwo()
             ElseIf ApplyButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderTwoHideButtons()
+                CollapsePanelThree()
             ElseIf FooterButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderThree()
+                CollapsePanelFour()
             ElseIf ScanHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderFour()
+                CollapsePanelFive()
             End If
 
             ' This panel has no expand helper of its own, so its height and Type are set inline
-            ' here and in SelectFifthTheme.
+            ' here and in SelectFifthPanel.
             TopHeaderGroup2.Size = New Size(Me.TopHeaderGroup2.Size.Width, 265)
             TopButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize
         End If
     End Sub
 
-    Private Sub SelectSecondTheme(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SelectSecondPanel(ByVal sender As Object, ByVal e As System.EventArgs)
         If ViewHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-            CollapseHeaderOneHideButtons()
-            ExpandHeaderTwoShowButtons()
+            CollapsePanelTwo()
+            ExpandPanelThree()
         Else
             If TopButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderOne()
+                CollapsePanelOne()
             ElseIf ApplyButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderTwoHideButtons()
+                CollapsePanelThree()
             ElseIf FooterButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderThree()
+                CollapsePanelFour()
             ElseIf ScanHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderFour()
+                CollapsePanelFive()
             End If
-            ExpandHeaderOneShowButtons()
+            ExpandPanelTwo()
         End If
 
     End Sub
 
-    Private Sub SelectThirdTheme(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SelectThirdPanel(ByVal sender As Object, ByVal e As System.EventArgs)
         If ApplyButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-            CollapseHeaderTwoHideButtons()
+            CollapsePanelThree()
             ' Opening the fourth panel is done inline because no expand helper exists for it.
             FooterHeaderGroup.Size = New Size(Me.FooterHeaderGroup.Size.Width, 265)
             FooterButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize
         Else
             If TopButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderOne()
+                CollapsePanelOne()
             ElseIf ViewHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderOneHideButtons()
+                CollapsePanelTwo()
             ElseIf FooterButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderThree()
+                CollapsePanelFour()
             ElseIf ScanHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderFour()
+                CollapsePanelFive()
             End If
-            ExpandHeaderTwoShowButtons()
+            ExpandPanelThree()
         End If
 
     End Sub
 
-    Private Sub SelectFourthTheme(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SelectFourthPanel(ByVal sender As Object, ByVal e As System.EventArgs)
         If FooterButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-            CollapseHeaderThree()
+            CollapsePanelFour()
             ' The fifth panel uses StatusHeaderGroup for its height but ScanHeaderSpec for its
             ' open or collapsed state.
             StatusHeaderGroup.Size = New Size(Me.StatusHeaderGroup.Size.Width, 265)
             ScanHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize
         Else
             If TopButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderOne()
+                CollapsePanelOne()
             ElseIf ViewHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderOneHideButtons()
+                CollapsePanelTwo()
             ElseIf ApplyButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderTwoHideButtons()
+                CollapsePanelThree()
             ElseIf ScanHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderFour()
+                CollapsePanelFive()
             End If
             FooterHeaderGroup.Size = New Size(Me.FooterHeaderGroup.Size.Width, 265)
             FooterButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize
@@ -366,21 +366,21 @@ Partial Public Class FrmMain : Inherits Form
 
     End Sub
 
-    Private Sub SelectFifthTheme(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SelectFifthPanel(ByVal sender As Object, ByVal e As System.EventArgs)
         If ScanHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-            CollapseHeaderFour()
+            CollapsePanelFive()
             ' Opening the first panel from the fifth closes the cycle.
             TopHeaderGroup2.Size = New Size(Me.TopHeaderGroup2.Size.Width, 265)
             TopButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize
         Else
             If TopButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderOne()
+                CollapsePanelOne()
             ElseIf ViewHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderOneHideButtons()
+                CollapsePanelTwo()
             ElseIf ApplyButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderTwoHideButtons()
+                CollapsePanelThree()
             ElseIf FooterButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize Then
-                CollapseHeaderThree()
+                CollapsePanelFour()
             End If
             StatusHeaderGroup.Size = New Size(Me.StatusHeaderGroup.Size.Width, 265)
             ScanHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize
@@ -389,10 +389,10 @@ Partial Public Class FrmMain : Inherits Form
     End Sub
 
     ''' <summary>
-    ''' This method works on TopHeaderGroup2 and TopButtonSpec, while ExpandHeaderOneShowButtons
-    ''' works on TopHeaderGroup and ViewHeaderSpec. The two names do not describe the same panel.
+    ''' The first panel is TopHeaderGroup2 with TopButtonSpec; the second is TopHeaderGroup with
+    ''' ViewHeaderSpec.
     ''' </summary>
-    Private Sub CollapseHeaderOne()
+    Private Sub CollapsePanelOne()
 
         TopHeaderGroup2.Size = New Size(Me.TopHeaderGroup2.Size.Width, 28)
         TopButtonSpec.Type = PaletteButtonSpecStyle.RibbonExpand
@@ -400,10 +400,10 @@ Partial Public Class FrmMain : Inherits Form
     End Sub
 
 
-    Private Sub ExpandHeaderOneShowButtons()
+    Private Sub ExpandPanelTwo()
         TopHeaderGroup.Size = New Size(Me.TopHeaderGroup.Size.Width, 265)
 
-        ' These buttons are visible only while their panel is open. CollapseHeaderOneHideButtons
+        ' These buttons are visible only while their panel is open. CollapsePanelTwo
         ' must hide the same set.
         ExitHeaderSpec.Visible = True
         ToolHeaderSpec.Visible = True
@@ -415,7 +415,7 @@ Partial Public Class FrmMain : Inherits Form
         ViewHeaderSpec.Type = PaletteButtonSpecStyle.RibbonMinimize
     End Sub
 
-    Private Sub CollapseHeaderOneHideButtons()
+    Private Sub CollapsePanelTwo()
         TopHeaderGroup.Size = New Size(Me.TopHeaderGroup.Size.Width, 28)
         ExitHeaderSpec.Visible = False
         ToolHeaderSpec.Visible = False
@@ -426,10 +426,10 @@ Partial Public Class FrmMain : Inherits Form
         ViewHeaderSpec.Type = PaletteButtonSpecStyle.RibbonExpand
     End Sub
 
-    Private Sub ExpandHeaderTwoShowButtons()
+    Private Sub ExpandPanelThree()
         BodyHeaderGroup.Size = New Size(Me.BodyHeaderGroup.Size.Width, 265)
 
-        ' This set must match the one CollapseHeaderTwoHideButtons hides.
+        ' This set must match the one CollapsePanelThree hides.
         BodyButtonSpec.Visible = True
         CancelButtonSpec.Visible = True
         ActionButtonSpec.Visible = True
@@ -439,7 +439,7 @@ Partial Public Class FrmMain : Inherits Form
         ApplyButtonSpec.Type = PaletteButtonSpecStyle.RibbonMinimize
     End Sub
 
-    Private Sub CollapseHeaderTwoHideButtons()
+    Private Sub CollapsePanelThree()
         BodyHeaderGroup.Size = New Size(Me.BodyHeaderGroup.Size.Width, 28)
 
         BodyButtonSpec.Visible = False
@@ -450,7 +450,7 @@ Partial Public Class FrmMain : Inherits Form
         ApplyButtonSpec.Type = PaletteButtonSpecStyle.RibbonExpand
     End Sub
 
-    Private Sub CollapseHeaderThree()
+    Private Sub CollapsePanelFour()
         FooterHeaderGroup.Size = New Size(Me.FooterHeaderGroup.Size.Width, 28)
 
         FooterButtonSpec.Type = PaletteButtonSpecStyle.RibbonExpand
