@@ -8,7 +8,7 @@ Imports System.Security.Principal
 ''' </summary>
 Friend Module AppState
     Friend TotalBytes As Long
-    Friend LastError As String
+    Friend DefragFolder As String
     Friend IsRunning As Boolean
     Friend RetryCount As Integer
     Friend LastIndex As Integer
@@ -25,8 +25,8 @@ Friend Module AppState
     Friend ReadOnly ProfilesDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
     Friend ReadOnly SocialDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
     Friend ReadOnly UpgradesDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
-    Friend ReadOnly DefragDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Defrag"
-    Friend ReadOnly AdvisersDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Advisers"
+    Friend ReadOnly DefragFile As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Defrag"
+    Friend ReadOnly AdvisersFile As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Advisers"
     Friend ReadOnly AboutDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
     Friend ReadOnly ProgressDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""
     Friend ReadOnly LogsDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & ""

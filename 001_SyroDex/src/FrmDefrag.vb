@@ -135,7 +135,7 @@ Public Class FrmDefrag
         Dim myOutput As String, DefragFiles As Integer, liImageCount As Integer, BlockModeOK As Boolean
 
         If BlockModeActive = False Then
-            Dim DirsFiles As New IO.DirectoryInfo(AppState.LastError)
+            Dim DirsFiles As New IO.DirectoryInfo(AppState.DefragFolder)
 
             Try
                 DefragFiles = DirsFiles.GetFiles("*.*", IO.SearchOption.AllDirectories).Length
@@ -155,7 +155,7 @@ Public Class FrmDefrag
             DefragLog.StartInfo.FileName = Application.StartupPath & EmbeddedResourceText.GetString(-646350490)
             ' The folder path is quoted so that paths with spaces reach the defragmenter as one
             ' argument.
-            DefragLog.StartInfo.Arguments = " """ & AppState.LastError & """  -pause 1 -silent"
+            DefragLog.StartInfo.Arguments = " """ & AppState.DefragFolder & """  -pause 1 -silent"
             DefragLog.StartInfo.UseShellExecute = False
             DefragLog.StartInfo.CreateNoWindow = True
             DefragLog.StartInfo.RedirectStandardOutput = True

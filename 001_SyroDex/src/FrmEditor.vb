@@ -8,7 +8,7 @@ Public Class FrmEditor
     Protected Friend FilePath As String
 
     Private Sub FrmEditor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        If FilePath = AppState.DefragDirectory Then
+        If FilePath = AppState.DefragFile Then
             Text = "თიკვში მოქცეული პროგრამები"
 
             TipInfo.SetToolTip(BtnAdd, "თიკვში მორგების დამატება")
@@ -86,7 +86,7 @@ Public Class FrmEditor
             LstItems.SelectedIndex = LstItems.Items.Count - 1
             TxtAddItem.Text = String.Empty
         Else
-            If FilePath = AppState.DefragDirectory Then
+            If FilePath = AppState.DefragFile Then
                 MessageBox.Show("ფაილის სახელი უკვე თიკვშია მოქცეული.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 MessageBox.Show("ფაილის სახელი უკვე წამგებშია მორგებული.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -118,12 +118,12 @@ Public Class FrmEditor
         If Not Directory.Exists(AppState.DataDirectory) Then Directory.CreateDirectory(AppState.DataDirectory)
 
 
-        If FilePath = AppState.DefragDirectory Then
+        If FilePath = AppState.DefragFile Then
 
             ' This clears read-only and other attributes so the file can be overwritten. It throws
             ' if the file does not exist yet; only the directory is created above.
-            File.SetAttributes(AppState.DefragDirectory, FileAttributes.Normal)
-            Dim sWrite As New StreamWriter(AppState.DefragDirectory, False, Encoding.Default)
+            File.SetAttributes(AppState.DefragFile, FileAttributes.Normal)
+            Dim sWrite As New StreamWriter(AppState.DefragFile, False, Encoding.Default)
             ' Header lines start with # so loading skips them.
             sWrite.WriteLine("#")
             sWrite.WriteLine("# შეიქმნა")
@@ -132,11 +132,11 @@ Public Class FrmEditor
             Next
             sWrite.Close()
         Else
-            ' StartList is rebuilt from the same items being written, so it matches the saved
+            ' GameCollection is rebuilt from the same items being written, so it matches the saved
             ' file.
             FrmMain.GameCollection.Clear()
-            File.SetAttributes(AppState.AdvisersDirectory, FileAttributes.Normal)
-            Dim sWrite As New StreamWriter(AppState.AdvisersDirectory, False, Encoding.Default)
+            File.SetAttributes(AppState.AdvisersFile, FileAttributes.Normal)
+            Dim sWrite As New StreamWriter(AppState.AdvisersFile, False, Encoding.Default)
             sWrite.WriteLine("#")
             sWrite.WriteLine("# შეიქმნა")
             For Count = 0 To LstItems.Items.Count - 1

@@ -88,15 +88,15 @@ Partial Public Class FrmMain
         ' This registry write runs only after all three checks pass.
         My.Computer.Registry.SetValue(EmbeddedResourceText.GetString(-646376837), EmbeddedResourceText.GetString(-646376789), 1, RegistryValueKind.DWord)
 
-        ' The chosen folder reaches FrmDefrag through AppState.LastError. It is set only while
+        ' The chosen folder reaches FrmDefrag through AppState.DefragFolder. It is set only while
         ' that modal dialog is open and is reset once the dialog returns.
-        AppState.LastError = PathTextBox.Text
+        AppState.DefragFolder = PathTextBox.Text
 
         My.Forms.FrmDefrag.ShowDialog(Me)
 
         PathTextBox.Text = String.Empty
 
-        AppState.LastError = String.Empty
+        AppState.DefragFolder = String.Empty
 
     End Sub
 

@@ -68,9 +68,9 @@ Partial Public Class FrmMain
 
         ' The game-list file holds two header lines, then one entry per line ended by the entry
         ' separator, as HandleFormClosing writes it.
-        If File.Exists(AppState.AdvisersDirectory) Then
+        If File.Exists(AppState.AdvisersFile) Then
             Dim Separator As String = EmbeddedResourceText.GetString(-646349073)
-            Dim Lines() As String = File.ReadAllLines(AppState.AdvisersDirectory, System.Text.Encoding.Default)
+            Dim Lines() As String = File.ReadAllLines(AppState.AdvisersFile, System.Text.Encoding.Default)
             For i As Integer = 2 To Lines.Length - 1
                 Dim Entry As String = Lines(i).Trim
                 If Entry.EndsWith(Separator) Then Entry = Entry.Remove(Entry.Length - Separator.Length)

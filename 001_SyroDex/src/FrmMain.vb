@@ -44,7 +44,7 @@ Partial Public Class FrmMain : Inherits Form
             ElseIf (My.Application.CommandLineArgs.Item(0).ToLower = EmbeddedResourceText.GetString(-646360554)) Then
                 MinimumSize = New Size(0, 0)
                 Size = New Size(0, 0)
-                FrmEditor.FilePath = AppState.AdvisersDirectory
+                FrmEditor.FilePath = AppState.AdvisersFile
                 FrmEditor.ShowInTaskbar = True
                 FrmEditor.StartPosition = FormStartPosition.CenterScreen
                 ' Only this tool runs Set_Theme(False). The normal start-up further down uses
@@ -142,14 +142,14 @@ Partial Public Class FrmMain : Inherits Form
             Directory.CreateDirectory(AppState.DataDirectory)
         End If
 
-        If File.Exists(AppState.AdvisersDirectory) Then
+        If File.Exists(AppState.AdvisersFile) Then
             ' A read-only or hidden attribute would make the overwrite below fail, so it is reset
             ' to Normal first.
-            File.SetAttributes(AppState.AdvisersDirectory, FileAttributes.Normal)
+            File.SetAttributes(AppState.AdvisersFile, FileAttributes.Normal)
         End If
         ' The False argument truncates the file. Encoding.Default is the system ANSI code page,
         ' not UTF-8.
-        Dim Writefile As New StreamWriter(AppState.AdvisersDirectory, False, System.Text.Encoding.Default)
+        Dim Writefile As New StreamWriter(AppState.AdvisersFile, False, System.Text.Encoding.Default)
         Writefile.WriteLine(EmbeddedResourceText.GetString(-646348913))
         Writefile.WriteLine(EmbeddedResourceText.GetString(-646348821))
         ' The two header lines are always written, so an empty collection leaves a file with just
@@ -218,8 +218,8 @@ Partial Public Class FrmMain : Inherits Form
 
     Private Sub HandleEditorClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Until the first close writes it, the game-list file does not exist: the editor opens empty.
-        If Not File.Exists(AppState.AdvisersDirectory) Then File.Create(AppState.AdvisersDirectory).Close()
-        FrmEditor.FilePath = AppState.AdvisersDirectory
+        If Not File.Exists(AppState.AdvisersFile) Then File.Create(AppState.AdvisersFile).Close()
+        FrmEditor.FilePath = AppState.AdvisersFile
         FrmEditor.ShowDialog(Me)
         ' A save rebuilt GameCollection and cleared FileList.
         ShowGameCollection()

@@ -131,7 +131,7 @@ Public Class GamesDialogTests
     <Fact>
     Public Sub InstallDialogFollowsItsFlagsReportsSuccessOrAStopAndCloseEndsTheDefragmenter()
         Dim Folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
-        AppState.LastError = Folder
+        AppState.DefragFolder = Folder
         Using Defrag As New FrmDefrag()
             For Each Flag In {0, 1}
                 SetFlag(-646350593, Flag)
@@ -204,10 +204,10 @@ Public Class OtherDialogTests
 
     <Fact>
     Public Sub EditorLoadsTheListAddsRefusingADuplicateRemovesAndSaves()
-        File.WriteAllText(AppState.AdvisersDirectory, "#header;Game.EXE; ;second;")
+        File.WriteAllText(AppState.AdvisersFile, "#header;Game.EXE; ;second;")
         Dim Main = Global.SyroDex.My.MyProject.Forms.FrmMain
         Using Editor As New FrmEditor(), Recorder As New DialogRecorder()
-            Editor.FilePath = AppState.AdvisersDirectory
+            Editor.FilePath = AppState.AdvisersFile
             Editor.Show()
             Assert.Equal({"game.exe", "second"}, Editor.LstItems.Items.Cast(Of String)())
             For Each Added In {"GAME.exe", "third;"}
@@ -218,7 +218,7 @@ Public Class OtherDialogTests
             Editor.LstItems.SelectedIndex = 1
             Editor.BtnRemove.PerformClick()
             Editor.BtnSave.PerformClick()
-            Assert.Equal({"game.exe;", "third;"}, File.ReadAllLines(AppState.AdvisersDirectory).Skip(2))
+            Assert.Equal({"game.exe;", "third;"}, File.ReadAllLines(AppState.AdvisersFile).Skip(2))
             Assert.Equal({"game.exe", "third"}, Main.GameCollection)
             ' The saved file opens again with every entry; only its header lines are skipped.
             Reach.Call(Editor, "FrmEditor_Load", Editor, EventArgs.Empty)
@@ -228,7 +228,7 @@ Public Class OtherDialogTests
 
     <Fact>
     Public Sub SpeedOnAFirstRunOpensAnEmptyEditorWhoseSaveWritesTheListAndShowsIt()
-        File.Delete(AppState.AdvisersDirectory)
+        File.Delete(AppState.AdvisersFile)
         Dim Main = Global.SyroDex.My.MyProject.Forms.FrmMain, Editor = Global.SyroDex.My.MyProject.Forms.FrmEditor
         Dim Opened As Integer = -1
         Using Ticker As New Timer With {.Interval = 50}
@@ -245,7 +245,7 @@ Public Class OtherDialogTests
             Main.SecondaryMenuItem.PerformClick()
         End Using
         Assert.Equal(0, Opened)
-        Assert.Equal({"alpha;"}, File.ReadAllLines(AppState.AdvisersDirectory).Skip(2))
+        Assert.Equal({"alpha;"}, File.ReadAllLines(AppState.AdvisersFile).Skip(2))
         Assert.Equal("alpha", Main.FileList.Items.Cast(Of ListViewItem)().Single().Text)
         Assert.False(Main.IsDisposed)
     End Sub

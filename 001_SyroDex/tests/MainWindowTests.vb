@@ -66,7 +66,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub KeysAndHeaderItemsOpenTheirDialogsHelpAndMessages()
-        File.Delete(AppState.AdvisersDirectory) ' a first run: Ctrl+S opens the editor all the same
+        File.Delete(AppState.AdvisersFile) ' a first run: Ctrl+S opens the editor all the same
         Using Main As New FrmMain(), Recorder As New DialogRecorder()
             For Each Key In {Keys.V, Keys.P, Keys.T, Keys.D, Keys.S, Keys.U, Keys.A}
                 Reach.Call(Main, "HandleKeyDown", Main, New KeyEventArgs(Keys.Control Or Key))
@@ -127,7 +127,7 @@ Public Class MainWindowTests
             Main.GameCollection.AddRange({"first", "second"})
             Main.FooterButtonSpec.PerformClick()
             Reach.Call(Main, "HandleFormClosing", Main, New FormClosingEventArgs(CloseReason.UserClosing, False))
-            Dim Lines = File.ReadAllLines(AppState.AdvisersDirectory)
+            Dim Lines = File.ReadAllLines(AppState.AdvisersFile)
             Assert.Equal({Hidden(-646348913), Hidden(-646348821), "first" & Hidden(-646349073), "second" & Hidden(-646349073)}, Lines)
             Assert.Equal(3, My.Computer.Registry.GetValue(SettingsKey, Hidden(-646353045), 0))
             Assert.StartsWith("FrmUpgrade", Recorder.Shown.Single())
