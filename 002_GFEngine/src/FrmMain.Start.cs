@@ -29,7 +29,7 @@ public partial class FrmMain
     {
         this.InitializeComponent();
         this.Load += this.FrmMain_Load;
-        this.dataDirectory = Path.Combine(c.ah().FileSystem.SpecialDirectories.MyDocuments, "GFEngine");
+        this.dataDirectory = Path.Combine(MyProject.Computer.FileSystem.SpecialDirectories.MyDocuments, "GFEngine");
         this.customServicesFile = Path.Combine(this.dataDirectory, "CustomServices.txt");
         this.reservedFile = Path.Combine(this.dataDirectory, "Reserved.txt");
         this.stoppedServicesFile = Path.Combine(this.dataDirectory, "StoppedServices.txt");
@@ -65,31 +65,29 @@ internal static class g
     internal static string bb(int id) => @"HKEY_CURRENT_USER\Software\GFEngine\" + id;
 }
 
-/// <summary>The My accessor: <c>ah()</c> is My.Computer, <c>ak().bx()</c> the progress window and <c>dq()</c> its bar.</summary>
-internal static class c
+/// <summary>VB's My accessors: My.Computer, and My.Forms.FrmProgress for the progress window.</summary>
+internal static class MyProject
 {
-    private static readonly Microsoft.VisualBasic.Devices.Computer computer = new();
-    private static readonly Forms forms = new();
+    internal static Microsoft.VisualBasic.Devices.Computer Computer { get; } = new();
 
-    internal static Microsoft.VisualBasic.Devices.Computer ah() => computer;
+    internal static MyForms Forms { get; } = new();
 
-    internal static Forms ak() => forms;
-
-    internal static System.Windows.Forms.ProgressBar dq(this SyroDex.FrmProgress form) => form.PBProgress;
-
-    internal sealed class Forms
+    internal sealed class MyForms
     {
         private SyroDex.FrmProgress progress;
 
         /// <summary>The progress window's default instance, made anew once it has been closed.</summary>
-        internal SyroDex.FrmProgress bx()
+        internal SyroDex.FrmProgress FrmProgress
         {
-            if (this.progress == null || this.progress.IsDisposed)
+            get
             {
-                this.progress = new SyroDex.FrmProgress();
-            }
+                if (this.progress == null || this.progress.IsDisposed)
+                {
+                    this.progress = new SyroDex.FrmProgress();
+                }
 
-            return this.progress;
+                return this.progress;
+            }
         }
     }
 }

@@ -123,7 +123,7 @@ public partial class FrmMain : System.Windows.Forms.Form
         try
         {
             this.GetBackgroundWorker().RunWorkerAsync();
-            c.ak().bx().Show();
+            MyProject.Forms.FrmProgress.Show();
         }
         catch (System.Exception)
         {
@@ -146,7 +146,7 @@ public partial class FrmMain : System.Windows.Forms.Form
     /// </summary>
     private void GameModeWorker_RunWorkerCompleted(object sender, System.ComponentModel.RunWorkerCompletedEventArgs e)
     {
-        c.ak().bx().Close();
+        MyProject.Forms.FrmProgress.Close();
         string historyFile;
         System.IO.StreamWriter writer;
         System.Diagnostics.Process game, launcher;
@@ -158,7 +158,7 @@ public partial class FrmMain : System.Windows.Forms.Form
         {
             // The same registry flag picks the launch path: when it is 1 the game is not started
             // here and its path is instead passed to the companion executable as its argument.
-            if (Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334723170), g.bb(1334723104), 0)) != 1)
+            if (Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334723170), g.bb(1334723104), 0)) != 1)
             {
                 game = new System.Diagnostics.Process();
                 game.StartInfo.FileName = this.AppPath;
@@ -175,7 +175,7 @@ public partial class FrmMain : System.Windows.Forms.Form
             {
                 launcher = new System.Diagnostics.Process();
                 launcher.StartInfo.FileName = System.Windows.Forms.Application.StartupPath + g.bb(1334723089);
-                if (Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334723170), g.bb(1334723104), 0)) == 1)
+                if (Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334723170), g.bb(1334723104), 0)) == 1)
                 {
                     launcher.StartInfo.Arguments = this.AppPath;
                 }
@@ -193,7 +193,7 @@ public partial class FrmMain : System.Windows.Forms.Form
             {
             }
 
-            historyFile = c.ah().FileSystem.SpecialDirectories.MyDocuments + g.bb(1334722998);
+            historyFile = MyProject.Computer.FileSystem.SpecialDirectories.MyDocuments + g.bb(1334722998);
             bool alreadyListed = false;
             // Entries are split on ';' and compared after trimming, case-sensitively; a path that
             // differs only in letter case is treated as new and appended again.
@@ -437,7 +437,7 @@ public partial class FrmMain : System.Windows.Forms.Form
         System.IO.File.SetAttributes(this.stoppedServicesFile, System.IO.FileAttributes.ReadOnly);
         // Shell commands need the registry switch set and Windows Vista or later (major version
         // 6+).
-        if (Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334723170), g.bb(1334726123), 0)) == 1 && System.Environment.OSVersion.Version.Major >= 6)
+        if (Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334723170), g.bb(1334726123), 0)) == 1 && System.Environment.OSVersion.Version.Major >= 6)
         {
             try
             {
@@ -509,7 +509,7 @@ public partial class FrmMain : System.Windows.Forms.Form
                 // The current scheme is parsed from the tool's output: the first 19 characters are
                 // dropped and text up to the next space is kept. If no space follows, Remove
                 // throws and the catch records a placeholder.
-                string output = powerCfg.StandardOutput.ReadToEnd().ToString().Remove(0, 19);
+                string output = powerCfg.StandardOutput.ReadToEnd().Remove(0, 19);
                 int spaceIndex = output.IndexOf(' ', 0);
                 string activeScheme = output.Remove(spaceIndex, output.Length - spaceIndex);
                 // The active scheme is switched before the old one is recorded; if AppendLine
@@ -529,7 +529,7 @@ public partial class FrmMain : System.Windows.Forms.Form
             restoreData.AppendLine(g.bb(1334722948));
         }
 
-        if (Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334723170), g.bb(1334726169), 0)) == 1)
+        if (Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334723170), g.bb(1334726169), 0)) == 1)
         {
             this.Invoke(new ProgressCallback(this.SetProgress), 90);
             FrmMain.TrimWorkingSets();
@@ -571,8 +571,8 @@ public partial class FrmMain : System.Windows.Forms.Form
         {
             // The old value is read with a fallback of 200000 when absent, so restore writes that
             // default back even if no value existed before.
-            restoreData.AppendLine(Conversions.ToString(Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334727093), g.bb(1334727043), 200000))) + g.bb(1334722948));
-            c.ah().Registry.SetValue(g.bb(1334727093), g.bb(1334727043), 0, Microsoft.Win32.RegistryValueKind.DWord);
+            restoreData.AppendLine(Conversions.ToString(Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334727093), g.bb(1334727043), 200000))) + g.bb(1334722948));
+            MyProject.Computer.Registry.SetValue(g.bb(1334727093), g.bb(1334727043), 0, Microsoft.Win32.RegistryValueKind.DWord);
             restoreNeeded = true;
         }
         else
@@ -582,8 +582,8 @@ public partial class FrmMain : System.Windows.Forms.Form
 
         if (this.IsOptionEnabled(g.bb(1334727039)))
         {
-            restoreData.AppendLine(Conversions.ToString(Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334726997), g.bb(1334726921), 1))) + g.bb(1334722948));
-            c.ah().Registry.SetValue(g.bb(1334726997), g.bb(1334726921), 0, Microsoft.Win32.RegistryValueKind.DWord);
+            restoreData.AppendLine(Conversions.ToString(Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334726997), g.bb(1334726921), 1))) + g.bb(1334722948));
+            MyProject.Computer.Registry.SetValue(g.bb(1334726997), g.bb(1334726921), 0, Microsoft.Win32.RegistryValueKind.DWord);
             restoreNeeded = true;
         }
         else
@@ -593,9 +593,9 @@ public partial class FrmMain : System.Windows.Forms.Form
 
         if (this.IsOptionEnabled(g.bb(1334726881)))
         {
-            restoreData.AppendLine(Conversions.ToString(Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334727093), g.bb(1334726894), 400))) + g.bb(1334722948));
+            restoreData.AppendLine(Conversions.ToString(Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334727093), g.bb(1334726894), 400))) + g.bb(1334722948));
             // Written as a String even though the old value is read and recorded as an integer.
-            c.ah().Registry.SetValue(g.bb(1334727093), g.bb(1334726894), "100", Microsoft.Win32.RegistryValueKind.String);
+            MyProject.Computer.Registry.SetValue(g.bb(1334727093), g.bb(1334726894), "100", Microsoft.Win32.RegistryValueKind.String);
             restoreNeeded = true;
         }
         else
@@ -607,8 +607,8 @@ public partial class FrmMain : System.Windows.Forms.Form
         {
             // Reads and sets the key's default (unnamed) value; string.Empty as the name selects
             // it.
-            restoreData.AppendLine(Conversions.ToString(c.ah().Registry.GetValue(g.bb(1334726838), string.Empty, string.Empty)) + g.bb(1334722948));
-            c.ah().Registry.SetValue(g.bb(1334726838), string.Empty, g.bb(1334726784), Microsoft.Win32.RegistryValueKind.String);
+            restoreData.AppendLine(Conversions.ToString(MyProject.Computer.Registry.GetValue(g.bb(1334726838), string.Empty, string.Empty)) + g.bb(1334722948));
+            MyProject.Computer.Registry.SetValue(g.bb(1334726838), string.Empty, g.bb(1334726784), Microsoft.Win32.RegistryValueKind.String);
             restoreNeeded = true;
         }
         else
@@ -642,7 +642,7 @@ public partial class FrmMain : System.Windows.Forms.Form
         this.Invoke(new ProgressCallback(this.SetProgress), 100);
         // Only when all three conditions hold: the alternate launch flag, a second flag, and a
         // version below 6.2.
-        if (Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334723170), g.bb(1334723104), 0)) == 1 && Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334723170), g.bb(1334726684), 0)) == 1 && Conversions.ToDouble(Conversions.ToString(System.Environment.OSVersion.Version.Major) + g.bb(1334727156) + Conversions.ToString(System.Environment.OSVersion.Version.Minor)) < 6.2d)
+        if (Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334723170), g.bb(1334723104), 0)) == 1 && Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334723170), g.bb(1334726684), 0)) == 1 && Conversions.ToDouble(Conversions.ToString(System.Environment.OSVersion.Version.Major) + g.bb(1334727156) + Conversions.ToString(System.Environment.OSVersion.Version.Minor)) < 6.2d)
         {
             foreach (System.Diagnostics.Process process in System.Diagnostics.Process.GetProcessesByName(g.bb(1334723017)))
             {
@@ -739,7 +739,7 @@ public partial class FrmMain : System.Windows.Forms.Form
     {
         try
         {
-            return Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334727651), g.bb(1334726703), 0)) == 1 || System.IO.File.Exists(this.restoreStateFile);
+            return Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334727651), g.bb(1334726703), 0)) == 1 || System.IO.File.Exists(this.restoreStateFile);
         }
         catch (System.Exception)
         {
@@ -782,7 +782,7 @@ public partial class FrmMain : System.Windows.Forms.Form
     {
         try
         {
-            return Conversions.ToInteger(c.ah().Registry.GetValue(g.bb(1334727592) + this.profileName, option, 0)) == 1;
+            return Conversions.ToInteger(MyProject.Computer.Registry.GetValue(g.bb(1334727592) + this.profileName, option, 0)) == 1;
         }
         catch (System.Exception)
         {
@@ -796,7 +796,7 @@ public partial class FrmMain : System.Windows.Forms.Form
     }
     private void SetProgress(ref int value)
     {
-        c.ak().bx().dq().Value = value;
+        MyProject.Forms.FrmProgress.PBProgress.Value = value;
     }
     /// <summary>
     /// Passing -1 for both sizes asks Windows to trim each process's working set. Processes that

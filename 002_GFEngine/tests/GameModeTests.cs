@@ -51,7 +51,7 @@ public class GameModeTests
             Assert.Equal(1, marker.GetValue(Hidden(1334726703)));
         }
 
-        Assert.Equal(100, c.ak().bx().dq().Value);
+        Assert.Equal(100, MyProject.Forms.FrmProgress.PBProgress.Value);
         Assert.True((bool)Call(form, "IsGameMode"));
     }
 
