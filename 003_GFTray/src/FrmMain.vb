@@ -17,8 +17,8 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' Window handle of the current foreground window. GetProcessPID maps it to a process.
     ''' </summary>
-    Private RunningGame As Integer
-    Private ActivePID As Integer
+    Private ForegroundWindow As Integer
+    Private LastForegroundWindow As Integer
 
     Private TotalProcessorTime As Double
     Private DisplacedProcessorTime As Double
@@ -83,7 +83,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub ItmSyroDex_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrUpdateSet.Tick
+    Private Sub TmrUpdateSet_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrUpdateSet.Tick
         Try
             If IsGaming() Then
                 ' Assigned only on change, so the tray text is not reset every 2000 ms.
@@ -103,13 +103,13 @@ Partial Public Class FrmMain
                         Try
                             ' Both the last displaced process and the current foreground process
                             ' are put back to Normal.
-                            Dim DisplacedProcess As Process = Process.GetProcessById(GetProcessPID(ActivePID))
+                            Dim DisplacedProcess As Process = Process.GetProcessById(GetProcessPID(LastForegroundWindow))
                             If DisplacedProcess.PriorityClass <> ProcessPriorityClass.Normal Then DisplacedProcess.PriorityClass = ProcessPriorityClass.Normal
                         Catch DPREX As Exception
                         End Try
 
                         Try
-                            Dim GameProcess As Process = Process.GetProcessById(GetProcessPID(RunningGame))
+                            Dim GameProcess As Process = Process.GetProcessById(GetProcessPID(ForegroundWindow))
                             If GameProcess.PriorityClass <> ProcessPriorityClass.Normal Then GameProcess.PriorityClass = ProcessPriorityClass.Normal
                         Catch GPREX As Exception
                         End Try
@@ -121,13 +121,13 @@ Partial Public Class FrmMain
                 If BWGMLive.IsBusy Then
                     BWGMLive.CancelAsync()
                     Try
-                        Dim DisplacedProcess As Process = Process.GetProcessById(GetProcessPID(ActivePID))
+                        Dim DisplacedProcess As Process = Process.GetProcessById(GetProcessPID(LastForegroundWindow))
                         If DisplacedProcess.PriorityClass <> ProcessPriorityClass.Normal Then DisplacedProcess.PriorityClass = ProcessPriorityClass.Normal
                     Catch DPREX As Exception
                     End Try
 
                     Try
-                        Dim GameProcess As Process = Process.GetProcessById(GetProcessPID(RunningGame))
+                        Dim GameProcess As Process = Process.GetProcessById(GetProcessPID(ForegroundWindow))
                         If GameProcess.PriorityClass <> ProcessPriorityClass.Normal Then GameProcess.PriorityClass = ProcessPriorityClass.Normal
                     Catch GPREX As Exception
                     End Try
@@ -219,12 +219,12 @@ Partial Public Class FrmMain
         If BWGMLive.IsBusy Then
             BWGMLive.CancelAsync()
             Try
-                Dim DisplacedProcess As Process = Process.GetProcessById(GetProcessPID(ActivePID))
+                Dim DisplacedProcess As Process = Process.GetProcessById(GetProcessPID(LastForegroundWindow))
                 If DisplacedProcess.PriorityClass <> ProcessPriorityClass.Normal Then DisplacedProcess.PriorityClass = ProcessPriorityClass.Normal
             Catch DPREX As Exception
             End Try
             Try
-                Dim GameProcess As Process = Process.GetProcessById(GetProcessPID(RunningGame))
+                Dim GameProcess As Process = Process.GetProcessById(GetProcessPID(ForegroundWindow))
                 If GameProcess.PriorityClass <> ProcessPriorityClass.Normal Then GameProcess.PriorityClass = ProcessPriorityClass.Normal
             Catch GPREX As Exception
             End Try
@@ -255,18 +255,17 @@ Partial Public Class FrmMain
                     WS_Optimizer()
                 End If
             End If
-            RunningGame = GetForegroundWindow()
+            ForegroundWindow = GetForegroundWindow()
             ' This lookup is outside any Try. An exception here ends the worker, and the next tick
             ' restarts it while the live flag is 1.
-            Dim WorkingSetProcess As Process = Process.GetProcessById(GetProcessPID(RunningGame))
+            Dim WorkingSetProcess As Process = Process.GetProcessById(GetProcessPID(ForegroundWindow))
             ' Skips this process, so the tray never raises its own priority.
             If WorkingSetProcess.Id <> Process.GetCurrentProcess.Id Then
-                ' RunningGame and ActivePID hold window handles from GetForegroundWindow, not
-                ' process IDs. When the foreground window changes, the previous window's process
-                ' is put back to Normal.
-                If RunningGame <> ActivePID Then
+                ' When the foreground window changes, the previous window's process is put back
+                ' to Normal.
+                If ForegroundWindow <> LastForegroundWindow Then
                     Try
-                        Dim DisplacedProcess As Process = Process.GetProcessById(GetProcessPID(ActivePID))
+                        Dim DisplacedProcess As Process = Process.GetProcessById(GetProcessPID(LastForegroundWindow))
                         If DisplacedProcess.PriorityClass <> ProcessPriorityClass.Normal Then DisplacedProcess.PriorityClass = ProcessPriorityClass.Normal
                     Catch DPREX As Exception
                         'Process has previously exited
@@ -312,7 +311,7 @@ Partial Public Class FrmMain
                 ' This is recorded only after the priority step, so the next pass can tell which
                 ' window was displaced. It is never updated while this tray's own window is in
                 ' front.
-                ActivePID = RunningGame
+                LastForegroundWindow = ForegroundWindow
             End If
         Loop
     End Sub

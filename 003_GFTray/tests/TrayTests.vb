@@ -37,13 +37,13 @@ Public Class TrayTests
         Registry.SetValue(Hidden(-656983407), Hidden(-656983518), 1)
         File.WriteAllText(ConfigFile(), ";")
         Using Main As New FrmMain()
-            [Call](Main, "ItmSyroDex_Tick", Main, EventArgs.Empty)
+            [Call](Main, "TmrUpdateSet_Tick", Main, EventArgs.Empty)
             Assert.Equal(Hidden(-656983201), Main.NIcon.Text)
             Assert.Equal(Hidden(-656983364), Main.ItmGameMode.Text)
             Assert.True(Main.TmrHotKey.Enabled)
             File.Delete(ConfigFile())
             Registry.SetValue(Hidden(-656983407), Hidden(-656983518), 0)
-            [Call](Main, "ItmSyroDex_Tick", Main, EventArgs.Empty)
+            [Call](Main, "TmrUpdateSet_Tick", Main, EventArgs.Empty)
             Assert.Equal(Hidden(-656983356), Main.NIcon.Text)
             Assert.False(Main.TmrHotKey.Enabled)
         End Using
@@ -120,7 +120,7 @@ Public Class TrayTests
         Try
             Using Main As New FrmMain()
                 Main.TmrUpdateSet.Stop() ' only the test's own ticks run
-                [Call](Main, "ItmSyroDex_Tick", Main, EventArgs.Empty)
+                [Call](Main, "TmrUpdateSet_Tick", Main, EventArgs.Empty)
                 Dim Deadline = Date.Now.AddSeconds(5)
                 Do While Game.PriorityClass <> ProcessPriorityClass.AboveNormal AndAlso Date.Now < Deadline
                     Threading.Thread.Sleep(100)
@@ -128,7 +128,7 @@ Public Class TrayTests
                 Loop
                 Assert.Equal(ProcessPriorityClass.AboveNormal, Game.PriorityClass)
                 Registry.SetValue(Hidden(-656983407), Hidden(-656983341), 0)
-                [Call](Main, "ItmSyroDex_Tick", Main, EventArgs.Empty)
+                [Call](Main, "TmrUpdateSet_Tick", Main, EventArgs.Empty)
                 Game.Refresh()
                 Assert.Equal(ProcessPriorityClass.Normal, Game.PriorityClass)
                 Deadline = Date.Now.AddSeconds(5)
