@@ -109,7 +109,7 @@ Partial Public Class FrmGames
         gcSettings.Save()
     End Sub
 
-    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
+    Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Me.DialogResult = DialogResult.OK
     End Sub
     ''' <summary>
@@ -199,7 +199,7 @@ Partial Public Class FrmGames
         End If
     End Sub
 
-    Private Sub BtnLExplore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDefrag.Click
+    Private Sub BtnDefrag_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDefrag.Click
         Dim arLi As Integer
         Dim ItemSel As Integer
         For ItemSel = 0 To Me.LstGames.SelectedIndices.Count - 1

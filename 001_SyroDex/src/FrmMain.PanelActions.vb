@@ -29,16 +29,16 @@ Partial Public Class FrmMain
         ' item.
         If FileList.Items.Count > 0 Then
 
-            DirectCast(BodyButtonSpec, ButtonSpecAny).Enabled = ButtonEnabled.True
-            DirectCast(CancelButtonSpec, ButtonSpecAny).Enabled = ButtonEnabled.True
-            DirectCast(CloseButtonSpec, ButtonSpecAny).Enabled = ButtonEnabled.True
+            BodyButtonSpec.Enabled = ButtonEnabled.True
+            CancelButtonSpec.Enabled = ButtonEnabled.True
+            CloseButtonSpec.Enabled = ButtonEnabled.True
             FileList.ContextMenuStrip = TrayMenu
 
         Else
 
-            DirectCast(BodyButtonSpec, ButtonSpecAny).Enabled = ButtonEnabled.False
-            DirectCast(CancelButtonSpec, ButtonSpecAny).Enabled = ButtonEnabled.False
-            DirectCast(CloseButtonSpec, ButtonSpecAny).Enabled = ButtonEnabled.False
+            BodyButtonSpec.Enabled = ButtonEnabled.False
+            CancelButtonSpec.Enabled = ButtonEnabled.False
+            CloseButtonSpec.Enabled = ButtonEnabled.False
             FileList.ContextMenuStrip = Nothing
 
         End If

@@ -111,13 +111,13 @@ Partial Public Class FrmMain : Inherits Form
         ElseIf e.Control AndAlso e.KeyCode = Keys.D Then
             PrimaryMenuItem.PerformClick()
             e.Handled = True
-        ElseIf e.Control AndAlso e.KeyCode = Keys.S = True Then
+        ElseIf e.Control AndAlso e.KeyCode = Keys.S Then
             SecondaryMenuItem.PerformClick()
             e.Handled = True
-        ElseIf e.Control AndAlso e.KeyCode = Keys.U = True Then
+        ElseIf e.Control AndAlso e.KeyCode = Keys.U Then
             QuaternaryMenuItem.PerformClick()
             e.Handled = True
-        ElseIf e.Control AndAlso e.KeyCode = Keys.A = True Then
+        ElseIf e.Control AndAlso e.KeyCode = Keys.A Then
             QuinaryMenuItem.PerformClick()
             e.Handled = True
         ElseIf e.KeyCode = Keys.F1 Then
