@@ -228,10 +228,10 @@ Partial Public Class FrmGames
         FrmProgress.PBProgress.Value = 0
         FrmProgress.BtnCancel.Enabled = False
         ' RunWorkerAsync starts first, then ShowDialog blocks here until the progress form closes;
-        ' the worker cannot close it, so ThrdComplete2 re-enables Cancel to let the user do it.
+        ' the worker cannot close it, so DefragCompleted re-enables Cancel to let the user do it.
         Dim BGWThrd As New BackgroundWorker
-        AddHandler BGWThrd.DoWork, AddressOf Defrag2
-        AddHandler BGWThrd.RunWorkerCompleted, AddressOf ThrdComplete2
+        AddHandler BGWThrd.DoWork, AddressOf DefragGameFolder
+        AddHandler BGWThrd.RunWorkerCompleted, AddressOf DefragCompleted
         BGWThrd.RunWorkerAsync()
         FrmProgress.ShowDialog(Me)
     End Sub
@@ -400,7 +400,7 @@ Partial Public Class FrmGames
     ''' Runs on the BackgroundWorker thread and reads the selection, on the UI thread, the same way
     ''' as the click handlers, so it defragments the folder of the last selected game.
     ''' </summary>
-    Private Sub Defrag2()
+    Private Sub DefragGameFolder()
         Dim arLi2 As Integer
         Dim ItemSel2 As Integer
         Dim ExecDir2 As String = Nothing
@@ -428,7 +428,7 @@ Partial Public Class FrmGames
     ''' <summary>
     ''' Runs when the worker finishes and switches the progress form from the marquee to a full bar.
     ''' </summary>
-    Private Shared Sub ThrdComplete2()
+    Private Shared Sub DefragCompleted()
         FrmProgress.Text = " Progress"
         Try
             FrmProgress.QuitPic.Image = New Bitmap(Application.StartupPath & "\Resources\Iconquit.gif")

@@ -117,7 +117,7 @@ Public Class GamesDialogTests
         Dim Progress = Global.SyroDex.My.MyProject.Forms.FrmProgress
         Progress.PBProgress.Style = ProgressBarStyle.Marquee
         Progress.BtnCancel.Enabled = False
-        Reach.Call(GetType(FrmGames), "ThrdComplete2")
+        Reach.Call(GetType(FrmGames), "DefragCompleted")
         Assert.Equal(ProgressBarStyle.Blocks, Progress.PBProgress.Style)
         Assert.Equal(100, Progress.PBProgress.Value)
         Progress.Show()
