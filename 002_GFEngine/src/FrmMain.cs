@@ -264,7 +264,7 @@ public partial class FrmMain : System.Windows.Forms.Form
 
         // The list is rebuilt on every run so names from an earlier run never leak in.
         this.customServices.Clear();
-        bool restoreNeeded = default;
+        bool restoreNeeded = false;
         if (System.IO.File.Exists(this.customServicesFile))
         {
             var reader = new System.IO.StreamReader(this.customServicesFile, System.Text.Encoding.Default);
@@ -431,7 +431,6 @@ public partial class FrmMain : System.Windows.Forms.Form
         }
 
         writer.Close();
-        writer = null;
         // The record is made read-only after closing; the next run clears the attribute before
         // deleting it.
         System.IO.File.SetAttributes(this.stoppedServicesFile, System.IO.FileAttributes.ReadOnly);
@@ -620,8 +619,7 @@ public partial class FrmMain : System.Windows.Forms.Form
         // registry marker.
         if (restoreNeeded)
         {
-            System.IO.StreamWriter restoreWriter;
-            restoreWriter = new System.IO.StreamWriter(this.restoreStateFile, false, System.Text.Encoding.Default);
+            var restoreWriter = new System.IO.StreamWriter(this.restoreStateFile, false, System.Text.Encoding.Default);
             restoreWriter.Write(restoreData.ToString());
             restoreWriter.Close();
             System.IO.File.SetAttributes(this.restoreStateFile, System.IO.FileAttributes.ReadOnly);
@@ -630,8 +628,7 @@ public partial class FrmMain : System.Windows.Forms.Form
         // Tells the shell that associations changed so it refreshes cached state after the
         // registry edits.
         FrmMain.SHChangeNotify(FrmMain.ShellChangeEvent.SHCNE_ASSOCCHANGED, FrmMain.ShellChangeFlags.SHCNF_IDLIST, System.IntPtr.Zero, System.IntPtr.Zero);
-        Microsoft.Win32.RegistryKey stateKey;
-        stateKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(g.bb(1334726796), true);
+        Microsoft.Win32.RegistryKey stateKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(g.bb(1334726796), true);
         // The marker key is volatile, so it disappears at logoff or reboot and a restart does not
         // report game mode still active. Only this second assignment's key is used; the first open
         // is overwritten.
@@ -804,8 +801,7 @@ public partial class FrmMain : System.Windows.Forms.Form
     /// </summary>
     private static void TrimWorkingSets()
     {
-        System.Diagnostics.Process[] processes = System.Diagnostics.Process.GetProcesses();
-        foreach (System.Diagnostics.Process process in processes)
+        foreach (System.Diagnostics.Process process in System.Diagnostics.Process.GetProcesses())
         {
             try
             {
